@@ -1,0 +1,27 @@
+Option Strict Off
+Option Explicit On
+' API class cBDRS_AA_L_07_CBox2ServiceRt
+<System.Runtime.InteropServices.Guid("BD0DE421-DA49-4AAA-9E22-4B4C9521BFE0")> _
+Public Interface cBDRS_AA_L_07_CBox2ServiceRt
+
+	''' <summary>
+	''' Numeric getter for CBox2 service rating; Value is ByRef.
+	''' </summary>
+	<System.Runtime.InteropServices.DispId(1)> Function GetCapacityParam(ByVal RequestName As String, ByVal Item As Integer, ByRef Value As Double) As Integer
+
+	''' <summary>
+	''' String getter with the same RequestName and Item addressing.
+	''' </summary>
+	<System.Runtime.InteropServices.DispId(2)> Function GetCapacityParamString(ByVal RequestName As String, ByVal Item As Integer, ByRef Value As String) As Integer
+
+	''' <summary>
+	''' Numeric setter for the slot read above.
+	''' </summary>
+	<System.Runtime.InteropServices.DispId(3)> Function SetCapacityParam(ByVal RequestName As String, ByVal Item As Integer, ByVal Value As Double) As Integer
+
+	''' <summary>
+	''' String setter for the slot read by the string getter.
+	''' </summary>
+	<System.Runtime.InteropServices.DispId(4)> Function SetCapacityParamString(ByVal RequestName As String, ByVal Item As Integer, ByVal Value As String) As Integer
+
+End Interface

@@ -1,0 +1,27 @@
+Option Strict Off
+Option Explicit On
+' API class cBDRS_AA_L_07_CBox2Shear
+<System.Runtime.InteropServices.Guid("87BF033F-595E-4C3F-9EA5-1B3940AE1958")> _
+Public Interface cBDRS_AA_L_07_CBox2Shear
+	
+	''' <summary>
+	''' Numeric getter for CBox2 shear; Value is ByRef.
+	''' </summary>
+	<System.Runtime.InteropServices.DispId(1)> Function GetCapacityParam(ByVal RequestName As String, ByVal Item As Integer, ByRef Value As Double) As Integer
+	
+	''' <summary>
+	''' String getter using the same RequestName and Item addressing.
+	''' </summary>
+	<System.Runtime.InteropServices.DispId(2)> Function GetCapacityParamString(ByVal RequestName As String, ByVal Item As Integer, ByRef Value As String) As Integer
+
+	''' <summary>
+	''' Numeric setter paired with GetCapacityParam.
+	''' </summary>
+	<System.Runtime.InteropServices.DispId(3)> Function SetCapacityParam(ByVal RequestName As String, ByVal Item As Integer, ByVal Value As Double) As Integer
+	
+	''' <summary>
+	''' String setter paired with GetCapacityParamString.
+	''' </summary>
+	<System.Runtime.InteropServices.DispId(4)> Function SetCapacityParamString(ByVal RequestName As String, ByVal Item As Integer, ByVal Value As String) As Integer
+	
+End Interface

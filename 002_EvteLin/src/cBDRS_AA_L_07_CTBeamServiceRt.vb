@@ -1,0 +1,27 @@
+Option Strict Off
+Option Explicit On
+' API class cBDRS_AA_L_07_CTBeamServiceRt
+<System.Runtime.InteropServices.Guid("050D225F-DF20-4BDB-823C-388A1A5CEF8A")> _
+Public Interface cBDRS_AA_L_07_CTBeamServiceRt
+	
+	''' <summary>
+	''' Numeric getter for T-beam service rating; Value is ByRef.
+	''' </summary>
+	<System.Runtime.InteropServices.DispId(1)> Function GetCapacityParam(ByVal RequestName As String, ByVal Item As Integer, ByRef Value As Double) As Integer
+	
+	''' <summary>
+	''' String getter using the same RequestName and Item addressing.
+	''' </summary>
+	<System.Runtime.InteropServices.DispId(2)> Function GetCapacityParamString(ByVal RequestName As String, ByVal Item As Integer, ByRef Value As String) As Integer
+	
+	''' <summary>
+	''' Numeric setter paired with the numeric getter.
+	''' </summary>
+	<System.Runtime.InteropServices.DispId(3)> Function SetCapacityParam(ByVal RequestName As String, ByVal Item As Integer, ByVal Value As Double) As Integer
+	
+	''' <summary>
+	''' String setter paired with the string getter.
+	''' </summary>
+	<System.Runtime.InteropServices.DispId(4)> Function SetCapacityParamString(ByVal RequestName As String, ByVal Item As Integer, ByVal Value As String) As Integer
+	
+End Interface

@@ -1,0 +1,17 @@
+Imports System.Runtime.InteropServices
+
+''' <summary>
+''' The Guid and DispIds 1 to 4 form the COM contract; changing either breaks callers already bound
+''' to this code.
+''' </summary>
+<Guid("AD8F40CF-C10E-4917-B440-3836EFB0D567")>
+Public Interface cDCdEuroCold06
+    <DispId(1)>
+    Function GetOverwrite(ByVal Name As String, ByVal Item As Integer, ByRef Value As Double, ByRef ProgDet As Boolean) As Integer
+    <DispId(2)>
+    Function GetPreference(ByVal Item As Integer, ByRef Value As Double) As Integer
+    <DispId(3)>
+    Function SetOverwrite(ByVal Name As String, ByVal Item As Integer, ByVal Value As Double, Optional ByVal ItemType As eItemType = eItemType.Objects) As Integer
+    <DispId(4)>
+    Function SetPreference(ByVal Item As Integer, ByVal Value As Double) As Integer
+End Interface

@@ -1,0 +1,21 @@
+Imports System.Runtime.InteropServices
+''' <summary>
+''' Each design code needs its own Guid; reusing a sibling's would make COM registration resolve to
+''' the wrong interface.
+''' </summary>
+<Guid("6686ab3c-7ae0-4181-80ca-6ec8fc52fb18")>
+Public Interface cDCoChinese_2002
+
+    <DispId(1)>
+    Function GetOverwrite(ByVal Name As String, ByVal Item As Integer, ByRef Value As Double, ByRef ProgDet As Boolean) As Integer
+
+    <DispId(2)>
+    Function GetPreference(ByVal Item As Integer, ByRef Value As Double) As Integer
+
+    <DispId(3)>
+    Function SetOverwrite(ByVal Name As String, ByVal Item As Integer, ByVal Value As Double, Optional ByVal ItemType As eItemType = eItemType.Objects) As Integer
+
+    <DispId(4)>
+    Function SetPreference(ByVal Item As Integer, ByVal Value As Double) As Integer
+
+End Interface

@@ -1,0 +1,21 @@
+Imports System.Runtime.InteropServices
+<Guid("4d27eceb-bc0a-4cc3-affe-8ed987cb0906")>
+Public Interface cDCoSP63133302011
+
+    <DispId(1)>
+    Function GetOverwrite(ByVal Name As String, ByVal Item As Integer, ByRef Value As Double, ByRef ProgDet As Boolean) As Integer
+
+    <DispId(2)>
+    Function GetPreference(ByVal Item As Integer, ByRef Value As Double) As Integer
+
+    ''' <summary>
+    ''' ItemType is optional and defaults to eItemType.Objects, so callers may pass only Name, Item
+    ''' and Value.
+    ''' </summary>
+    <DispId(3)>
+    Function SetOverwrite(ByVal Name As String, ByVal Item As Integer, ByVal Value As Double, Optional ByVal ItemType As eItemType = eItemType.Objects) As Integer
+
+    <DispId(4)>
+    Function SetPreference(ByVal Item As Integer, ByVal Value As Double) As Integer
+
+End Interface

@@ -1,0 +1,20 @@
+Imports System.Runtime.InteropServices
+''' <summary>
+''' Each design code needs its own Guid; reusing a sibling's would make COM registration resolve to
+''' the wrong interface.
+''' </summary>
+<Guid("39541ace-0cd0-458e-9f51-96237869012f")>
+Public Interface cDCoTS_500_2000_R2018
+
+    <DispId(1)>
+    Function GetOverwrite(ByVal Name As String, ByVal Item As Integer, ByRef Value As Double, ByRef ProgDet As Boolean) As Integer
+
+    <DispId(2)>
+    Function GetPreference(ByVal Item As Integer, ByRef Value As Double) As Integer
+
+    <DispId(3)>
+    Function SetOverwrite(ByVal Name As String, ByVal Item As Integer, ByVal Value As Double, Optional ByVal ItemType As eItemType = eItemType.Objects) As Integer
+
+    <DispId(4)>
+    Function SetPreference(ByVal Item As Integer, ByVal Value As Double) As Integer
+End Interface

@@ -1,0 +1,22 @@
+Imports System.Runtime.InteropServices
+
+''' <summary>
+''' The Guid and DispIds 1 to 4 form the COM contract; changing either breaks callers already bound
+''' to this code.
+''' </summary>
+<Guid("B77B6924-830B-4BBB-B1DC-9F73B6266BA5")>
+Public Interface cDCompColCSAS16_19
+
+    <DispId(1)>
+    Function GetOverwrite(ByVal Name As String, ByVal Item As Integer, ByRef Value As Double, ByRef ProgDet As Boolean) As Integer
+
+    <DispId(2)>
+    Function GetPreference(ByVal Item As Integer, ByRef Value As Double) As Integer
+
+    <DispId(3)>
+    Function SetOverwrite(ByVal Name As String, ByVal Item As Integer, ByVal Value As Double, Optional ByVal ItemType As eItemType = eItemType.Objects) As Integer
+
+    <DispId(4)>
+    Function SetPreference(ByVal Item As Integer, ByVal Value As Double) As Integer
+
+End Interface
