@@ -470,3 +470,41 @@ Public Enum eBridgeSegmentType
     <DispId(3)> Segment
     <DispId(4)> Closure
 End Enum
+
+''' <summary>
+''' Unit sets are named force_length_temperature, so a caller can read each part from the name.
+''' </summary>
+<Guid("3F594CBE-5A03-4976-BC50-81CD7D23C55B")> _
+Public Enum eUnits
+    <DispId(1)> lb_in_F = 1
+    <DispId(2)> lb_ft_F
+    <DispId(3)> kip_in_F
+    <DispId(4)> kip_ft_F
+    <DispId(5)> kN_mm_C
+    <DispId(6)> kN_m_C
+    <DispId(7)> N_mm_C
+    <DispId(8)> N_m_C
+    <DispId(9)> kN_cm_C
+    <DispId(10)> N_cm_C
+End Enum
+
+''' <summary>
+''' Templates for cFile.New2DFrame.
+''' </summary>
+<Guid("7E6D2FE3-8685-49D0-A5D6-98D8F3C36FA2")> _
+Public Enum e2DFrameType
+    <DispId(1)> PortalFrame
+    <DispId(2)> ConcentricBraced
+    <DispId(3)> EccentricBraced
+End Enum
+
+''' <summary>
+''' Templates for cFile.New3DFrame.
+''' </summary>
+<Guid("E2911E36-D664-48CA-BD86-037FEE0D70AC")> _
+Public Enum e3DFrameType
+    <DispId(1)> OpenFrame
+    <DispId(2)> PerimeterFrame
+    <DispId(3)> BeamSlab
+    <DispId(4)> FlatPlate
+End Enum

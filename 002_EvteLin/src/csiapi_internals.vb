@@ -250,3 +250,56 @@ Friend Class wDesignShearWall
         MyBase.New(objInner, version)
     End Sub
 End Class
+Friend Class wDConcShellACI350_20
+    Inherits cWrapper(Of cDConcShellACI350_20)
+    Implements cDConcShellACI350_20
+    Private Function GetPreference(ByVal Item As Integer, ByRef Value As Double) As Integer Implements cDConcShellACI350_20.GetPreference
+        Return ObjInner.GetPreference(Item, Value)
+    End Function
+    Private Function SetPreference(ByVal Item As Integer, ByVal Value As Double) As Integer Implements cDConcShellACI350_20.SetPreference
+        Return ObjInner.SetPreference(Item, Value)
+    End Function
+    Private Function GetOverwrite(ByVal Name As String, ByVal Item As Integer, ByRef Value As Double, ByRef ProgDet As Boolean) As Integer Implements cDConcShellACI350_20.GetOverwrite
+        Return ObjInner.GetOverwrite(Name, Item, Value, ProgDet)
+    End Function
+    Private Function SetOverwrite(ByVal Name As String, ByVal Item As Integer, ByVal Value As Double, Optional ByVal ItemType As eItemType = eItemType.Objects) As Integer Implements cDConcShellACI350_20.SetOverwrite
+        Return ObjInner.SetOverwrite(Name, Item, Value, ItemType)
+    End Function
+    Public Sub New(ByVal objInner As Object, ByVal version As Double)
+        MyBase.New(objInner, version)
+    End Sub
+End Class
+Friend Class wDConcreteShellDesignRequest
+    Inherits cWrapper(Of cDConcreteShellDesignRequest)
+    Implements cDConcreteShellDesignRequest
+    Private Function Add(RequestName As String, GroupList() As String, ComboList() As String, AutoCombo As Boolean, AutoComboCaseList() As String) As Integer Implements cDConcreteShellDesignRequest.Add
+        Return ObjInner.Add(RequestName, GroupList, ComboList, AutoCombo, AutoComboCaseList)
+    End Function
+    Private Function ChangeName(RequestName As String, NewRequestName As String) As Integer Implements cDConcreteShellDesignRequest.ChangeName
+        Return ObjInner.ChangeName(RequestName, NewRequestName)
+    End Function
+    Private Function Delete(RequestName As String) As Integer Implements cDConcreteShellDesignRequest.Delete
+        Return ObjInner.Delete(RequestName)
+    End Function
+    Private Function GetRequestList(ByRef NumberRequest As Integer, ByRef RequestList() As String) As Integer Implements cDConcreteShellDesignRequest.GetRequestList
+        Return ObjInner.GetRequestList(NumberRequest, RequestList)
+    End Function
+    Private Function GetGroupList(RequestName As String, ByRef NumberGroup As Integer, ByRef GroupList() As String) As Integer Implements cDConcreteShellDesignRequest.GetGroupList
+        Return ObjInner.GetGroupList(RequestName, NumberGroup, GroupList)
+    End Function
+    Private Function SetGroup(RequestName As String, GroupList() As String) As Integer Implements cDConcreteShellDesignRequest.SetGroup
+        Return ObjInner.SetGroup(RequestName, GroupList)
+    End Function
+    Private Function GetComboList(RequestName As String, ByRef NumberCombo As Integer, ByRef ComboList() As String) As Integer Implements cDConcreteShellDesignRequest.GetComboList
+        Return ObjInner.GetComboList(RequestName, NumberCombo, ComboList)
+    End Function
+    Private Function SetCombo(RequestName As String, ComboList() As String) As Integer Implements cDConcreteShellDesignRequest.SetCombo
+        Return ObjInner.SetCombo(RequestName, ComboList)
+    End Function
+    Private Function SetAutoCombo(RequestName As String, AutoComboCaseList() As String) As Integer Implements cDConcreteShellDesignRequest.SetAutoCombo
+        Return ObjInner.SetAutoCombo(RequestName, AutoComboCaseList)
+    End Function
+    Public Sub New(ByVal objInner As Object, ByVal version As Double)
+        MyBase.New(objInner, version)
+    End Sub
+End Class
