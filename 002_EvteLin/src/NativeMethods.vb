@@ -7,20 +7,28 @@ Imports System.Runtime.InteropServices.ComTypes
 ''' </summary>
 Friend Class NativeMethods
 
+    ''' <summary>
+    ''' IEnumMoniker, with Next taking one moniker at a time into a plain out argument.
+    ''' </summary>
+    <ComImport, Guid("00000102-0000-0000-C000-000000000046"), InterfaceType(ComInterfaceType.InterfaceIsIUnknown)>
+    Private Interface IEnumMonikerOne
+        <PreserveSig> Function [Next](ByVal celt As Integer, <Out> ByRef moniker As IMoniker, ByVal fetched As IntPtr) As Integer
+    End Interface
+
     <DllImport("ole32.dll", CharSet:=CharSet.Unicode, PreserveSig:=False)>
-    Private Shared Sub CLSIDFromProgID(ByVal progId As String, ByRef clsid As Guid)
+    Private Shared Sub CLSIDFromProgID(ByVal progId As String, <Out> ByRef clsid As Guid)
     End Sub
 
     <DllImport("oleaut32.dll", PreserveSig:=False)>
-    Private Shared Sub GetActiveObject(ByRef rclsid As Guid, ByVal reserved As IntPtr, <MarshalAs(UnmanagedType.IUnknown)> ByRef ppunk As Object)
+    Private Shared Sub GetActiveObject(ByRef rclsid As Guid, ByVal reserved As IntPtr, <Out, MarshalAs(UnmanagedType.IUnknown)> ByRef ppunk As Object)
     End Sub
 
     <DllImport("ole32.dll", PreserveSig:=False)>
-    Private Shared Sub GetRunningObjectTable(ByVal reserved As Integer, ByRef prot As IRunningObjectTable)
+    Private Shared Sub GetRunningObjectTable(ByVal reserved As Integer, <Out> ByRef prot As IRunningObjectTable)
     End Sub
 
     <DllImport("ole32.dll", PreserveSig:=False)>
-    Private Shared Sub CreateBindCtx(ByVal reserved As Integer, ByRef ppbc As IBindCtx)
+    Private Shared Sub CreateBindCtx(ByVal reserved As Integer, <Out> ByRef ppbc As IBindCtx)
     End Sub
 
     ''' <summary>
@@ -44,13 +52,13 @@ Friend Class NativeMethods
         GetRunningObjectTable(0, rot)
         CreateBindCtx(0, ctx)
         rot.EnumRunning(monikers)
-        Dim moniker(0) As IMoniker
-        While monikers.Next(1, moniker, IntPtr.Zero) = 0
+        Dim moniker As IMoniker = Nothing
+        While DirectCast(monikers, IEnumMonikerOne).Next(1, moniker, IntPtr.Zero) = 0
             Dim name As String = Nothing
-            moniker(0).GetDisplayName(ctx, Nothing, name)
+            moniker.GetDisplayName(ctx, Nothing, name)
             If name = displayName Then
                 Dim obj As Object = Nothing
-                rot.GetObject(moniker(0), obj)
+                rot.GetObject(moniker, obj)
                 Return obj
             End If
         End While
