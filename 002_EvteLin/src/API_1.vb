@@ -508,3 +508,26 @@ Public Enum e3DFrameType
     <DispId(3)> BeamSlab
     <DispId(4)> FlatPlate
 End Enum
+
+''' <summary>
+''' Shell types of an area section; ShellThin is 1.
+''' </summary>
+<Guid("EB15D055-284E-42E4-9FAC-0AAE894130B5")> _
+Public Enum eShellType
+    <DispId(1)> ShellThin = 1
+    <DispId(2)> ShellThick
+    <DispId(3)> Membrane
+    <DispId(4)> Layered
+End Enum
+
+''' <summary>
+''' Material types; NoDesign is 1.
+''' </summary>
+<Guid("506D87D8-F4F6-4E6B-B114-04161540D0F2")> _
+Public Enum eMatType
+    <DispId(1)> NoDesign = 1
+    <DispId(2)> Steel
+    <DispId(3)> Concrete
+    <DispId(4)> Rebar
+    <DispId(5)> Tendon
+End Enum

@@ -299,7 +299,7 @@ namespace Kudu.Get
                         DA.SetData(4, igloba);
 
                     }
-                    else if (SAPObjectName == "CSI.SAP2000.API.SAPObject" || SAPObjectName == "CSI.CSiBridge.API.SAPObject")
+                    else if (SAPObjectName == "CSI.SAP2000.API.SapObject" || SAPObjectName == "CSI.CSiBridge.API.SapObject")
                     {
                         // The SAP2000 and CSiBridge objects are queried point by point. The Ret
                         // output carries the code of the last coordinate call.
