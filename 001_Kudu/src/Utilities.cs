@@ -9,8 +9,8 @@ namespace Kudu
 {
     /// <summary>
     /// What the components share: the attached program and its model, the component being solved,
-    /// and the factors that convert the model's database units into the Rhino document's units for
-    /// the current pass.
+    /// and the factors between the model's database units and the Rhino document's units for the
+    /// current pass: each factor is one document unit expressed in database units.
     /// </summary>
     public static class Utilities
     {
@@ -72,7 +72,7 @@ namespace Kudu
 
         /// <summary>
         /// Keeps the model's present units, sets them to its database units for the pass, and
-        /// computes each kind's factor from the database units to the document's units.
+        /// computes each kind's factor.
         /// </summary>
         public static bool SetConversionFactors()
         {
@@ -85,9 +85,9 @@ namespace Kudu
             var parts = databaseUnits.ToString().Split('_');
             var docSystem = RhinoDoc.ActiveDoc.ModelUnitSystem;
             var imperial = IsImperial(docSystem);
-            double length = RhinoMath.UnitScale(LengthUnits[parts[1]], docSystem);
-            double force = ForceInNewtons[parts[0]] / (imperial ? ForceInNewtons["kip"] : ForceInNewtons["kN"]);
-            double temperature = parts[2] == (imperial ? "F" : "C") ? 1 : (imperial ? 1.8 : 1 / 1.8);
+            double length = RhinoMath.UnitScale(docSystem, LengthUnits[parts[1]]);
+            double force = (imperial ? ForceInNewtons["kip"] : ForceInNewtons["kN"]) / ForceInNewtons[parts[0]];
+            double temperature = parts[2] == (imperial ? "F" : "C") ? 1 : (imperial ? 1 / 1.8 : 1.8);
             factors[Unit.AbsoluteDistance] = length;
             factors[Unit.TranslationalDispl] = length;
             factors[Unit.RotationalDispl] = 1;
@@ -125,15 +125,15 @@ namespace Kudu
 
         public static double GetConversionFactor(Unit unit) => factors[unit];
 
-        public static void ConvertFromDefaultUnits(ref double value, Unit unit) => value *= factors[unit];
+        public static void ConvertFromDefaultUnits(ref double value, Unit unit) => value /= factors[unit];
 
         public static void ConvertFromDefaultUnits(ref double[] values, Unit unit)
         {
             for (int i = 0; i < values.Length; i++)
-                values[i] *= factors[unit];
+                values[i] /= factors[unit];
         }
 
-        public static void ConvertToDefaultUnits(ref double value, Unit unit) => value /= factors[unit];
+        public static void ConvertToDefaultUnits(ref double value, Unit unit) => value *= factors[unit];
 
         /// <summary>
         /// True for a zero return from the program; a nonzero one puts a warning on the active component.

@@ -143,7 +143,7 @@ namespace Kudu.Display
             // The centroid is scaled by the reciprocal of the length factor to convert it from
             // model units back to document units. With a factor of 1000, a reading of 5000 becomes
             // 5.
-            p.Transform(new Rhino.Geometry.Transform(1 / Utility.GetConversionFactor(Utility.Unit.AbsoluteDistance)));
+            p.Transform(Rhino.Geometry.Transform.Scale(Point3d.Origin, 1 / Utility.GetConversionFactor(Utility.Unit.AbsoluteDistance)));
 
             // Forces and moments use their own conversion factors, because moment carries both
             // force and length units.

@@ -171,7 +171,6 @@ namespace Kudu.Get
                 ConvertFromDefaultUnits(ref thermExp, Unit.ThermalCoefficient);
                 ConvertFromDefaultUnits(ref shearMod, Unit.StressInput);
                 ConvertFromDefaultUnits(ref fy, Unit.StressInput);
-                ConvertFromDefaultUnits(ref fy, Unit.StressInput);
                 ConvertFromDefaultUnits(ref fu, Unit.StressInput);
                 ConvertFromDefaultUnits(ref effFy, Unit.StressInput);
                 ConvertFromDefaultUnits(ref effFu, Unit.StressInput);

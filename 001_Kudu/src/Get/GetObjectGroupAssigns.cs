@@ -66,7 +66,7 @@ namespace Kudu.Get
                 return;
 
             // Get Data
-            var ret = 0;
+            var ret = 1;
             string name = null;
             int numName = 0;
             string[] groupNames = new string[0];
@@ -75,8 +75,8 @@ namespace Kudu.Get
             if (!DA.GetData<string>(1, ref name))
                 return;
 
-            // Every call writes into the same numName and groupNames, so the outputs hold the
-            // values left by the last call, the tendon query.
+            // Only the call whose object type has the name writes numName and groupNames, and the
+            // product of the returns is 0 as soon as one of them finds it.
             ret *= SapModel.PointObj.GetGroupAssign(name, ref numName, ref groupNames);
             ret *= SapModel.FrameObj.GetGroupAssign(name, ref numName, ref groupNames);
             ret *= SapModel.AreaObj.GetGroupAssign(name, ref numName, ref groupNames);
