@@ -7,7 +7,7 @@ Imports Xunit
 ''' </summary>
 Public Class HelperTests
 
-    Private Shared ReadOnly ModelFile As String = Path.Combine(AppContext.BaseDirectory, "model.json")
+    Private Shared ReadOnly ModelFile As String = Path.Combine(Path.GetDirectoryName(GetType(HelperTests).Assembly.Location), "model.json")
 
     Private Shared Function Start(progID As String, Optional modelFile As String = Nothing) As AnalysisProgram.Program
         Dim running As New AnalysisProgram.Program(If(modelFile, HelperTests.ModelFile), progID)
