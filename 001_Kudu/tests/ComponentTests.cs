@@ -165,7 +165,7 @@ public class ComponentTests : IDisposable
         Assert.Equal(new object[] { 420.0 }, Out(dead, "FZ"));
         var both = Solve("BaseReactions", null, In("LoadCaseComboName", "Dead", "1.4D"));
         Assert.Equal(new object[] { "Dead", "1.4D" }, Out(both, "LoadCase"));
-        Assert.Equal(new Point3d(0, 0, 0), Out(both, "Point").Single());
+        Assert.Equal(new Point3d(3, 3, 0), Out(both, "Point").Single());
     }
 
     [Fact]
@@ -277,7 +277,9 @@ public class ComponentTests : IDisposable
         RhinoDoc.ActiveDoc.ModelUnitSystem = UnitSystem.Millimeters;
         Assert.Equal(new Point3d(6000, 0, 3500), Out(Solve("GetJoints"), "Point")[3]);
         Assert.Equal(0.355, (double)Out(Solve("GetMaterialProperties"), "Fy")[1], 9);
-        Assert.Equal(new object[] { -1260000.0 }, Out(Solve("BaseReactions", null, In("LoadCaseComboName", "Dead")), "MY"));
+        var dead = Solve("BaseReactions", null, In("LoadCaseComboName", "Dead"));
+        Assert.Equal(new object[] { -1260000.0 }, Out(dead, "MY"));
+        Assert.Equal(new Point3d(3000, 3000, 0), Out(dead, "Point").Single());
         Assert.Equal(0.001, Utilities.GetConversionFactor(Utilities.Unit.AbsoluteDistance), 12);
         double x = 6000;
         Utilities.ConvertToDefaultUnits(ref x, Utilities.Unit.AbsoluteDistance);
