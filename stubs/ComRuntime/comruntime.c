@@ -102,17 +102,17 @@ static uint16_t *display_name(void *moniker) {
 }
 
 /* The running object table: what is registered under a moniker is found by its display name. */
-static struct { uint32_t cookie; uint16_t *name; void *punk; Moniker *moniker; } running[MAX_ENTRIES];
+static struct { uint32_t cookie; void *punk; Moniker *moniker; } running[MAX_ENTRIES];
 
 static HRESULT rot_register(void *self, uint32_t flags, void *punk, void *moniker, uint32_t *cookie) {
-    uint16_t *name = display_name(moniker);
     for (int i = 0; i < MAX_ENTRIES; i++)
         if (!running[i].cookie) {
+            uint16_t *name = display_name(moniker);
             CALL(punk, 1, RefFn)(punk);
             running[i].cookie = *cookie = nextCookie++;
             running[i].punk = punk;
-            running[i].name = name;
             CreateFileMoniker(name, &running[i].moniker);
+            free(name);
             return S_OK;
         }
     return E_INVALIDARG;
@@ -132,8 +132,8 @@ static int rot_find(void *moniker) {
     uint16_t *name = display_name(moniker);
     int found = -1;
     for (int i = 0; i < MAX_ENTRIES && found < 0; i++)
-        if (running[i].cookie && wlen(name) == wlen(running[i].name) &&
-            !memcmp(name, running[i].name, wlen(name) * sizeof(uint16_t))) found = i;
+        if (running[i].cookie && wlen(name) == wlen(running[i].moniker->name) &&
+            !memcmp(name, running[i].moniker->name, wlen(name) * sizeof(uint16_t))) found = i;
     free(name);
     return found;
 }
