@@ -32,21 +32,26 @@ namespace Kudu
         public static cSapModel SapModel;
         public static string SAPObjectName;
         static GH_Component activeObject;
-        static eUnits presentUnits;
+        static eUnits? presentUnits;
         static readonly Dictionary<Unit, double> factors = new Dictionary<Unit, double>();
 
         public static IEnumerable<T> GetEnumValues<T>() => Enum.GetValues(typeof(T)).Cast<T>();
 
-        public static void SetGH_ActiveObject(GH_Component component) => activeObject = component;
+        /// <summary>
+        /// Each component's solution starts here: no present units are kept yet.
+        /// </summary>
+        public static void SetGH_ActiveObject(GH_Component component)
+        {
+            activeObject = component;
+            presentUnits = null;
+        }
 
         /// <summary>
-        /// Attaches to the first running program found, once; false, with a message on the active
-        /// component, when none runs.
+        /// Attaches to the first running program found, on each call; false, with a message on the
+        /// active component, when none runs.
         /// </summary>
         public static bool IsAttached()
         {
-            if (SapModel != null)
-                return true;
             cHelper helper = new Helper();
             foreach (var progID in ProgIDs)
             {
@@ -57,6 +62,7 @@ namespace Kudu
                 SapModel = program.SapModel;
                 return true;
             }
+            SapModel = null;
             activeObject?.AddRuntimeMessage(GH_RuntimeMessageLevel.Error, "No running analysis program was found.");
             return false;
         }
@@ -71,14 +77,15 @@ namespace Kudu
         static bool IsImperial(Rhino.UnitSystem system) => system == Rhino.UnitSystem.Feet || system == Rhino.UnitSystem.Inches;
 
         /// <summary>
-        /// Keeps the model's present units, sets them to its database units for the pass, and
-        /// computes each kind's factor.
+        /// Keeps the model's present units on the pass's first call, sets them to its database units
+        /// for the pass, and computes each kind's factor.
         /// </summary>
         public static bool SetConversionFactors()
         {
             if (!IsAttached())
                 return false;
-            presentUnits = SapModel.GetPresentUnits();
+            if (presentUnits == null)
+                presentUnits = SapModel.GetPresentUnits();
             var databaseUnits = SapModel.GetDatabaseUnits();
             SapModel.SetPresentUnits(databaseUnits);
             // A unit set is named force_length_temperature, for example kN_m_C.
@@ -119,9 +126,14 @@ namespace Kudu
         };
 
         /// <summary>
-        /// Puts back the present units kept by SetConversionFactors.
+        /// Puts back the present units kept by SetConversionFactors, if any, once.
         /// </summary>
-        public static void SetSapModelTempPresentUnits() => SapModel.SetPresentUnits(presentUnits);
+        public static void SetSapModelTempPresentUnits()
+        {
+            if (presentUnits is eUnits units)
+                SapModel.SetPresentUnits(units);
+            presentUnits = null;
+        }
 
         public static double GetConversionFactor(Unit unit) => factors[unit];
 

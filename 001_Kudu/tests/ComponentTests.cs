@@ -20,7 +20,6 @@ public class ComponentTests : IDisposable
 
     public ComponentTests()
     {
-        Utilities.SapModel = null;
         RhinoDoc.ActiveDoc.ModelUnitSystem = UnitSystem.Meters;
         running = Start(null);
     }
@@ -65,14 +64,21 @@ public class ComponentTests : IDisposable
     }
 
     [Fact]
-    public void GetJointsReadsPointByPointFromAProgramThatListsOnlyNames()
+    public void GetJointsFollowsTheRunningProgramAndReadsPointByPointFromOneThatListsOnlyNames()
     {
-        running.UnsetAsActiveObject();
-        var other = Start("CSI.SAP2000.API.SapObject");
+        Assert.Equal(10, Out(Solve("GetJoints"), "NumberNames").Single());
+        running.ApplicationExit(false);
+        var closed = Solve("GetJoints");
+        Assert.Empty(Out(closed, "Point"));
+        Assert.NotEmpty(closed.RuntimeMessages(GH_RuntimeMessageLevel.Error));
+        Assert.Null(Utilities.SapModel);
+        var other = new AnalysisProgram.Program("model.json", "CSI.SAP2000.API.SapObject");
+        other.Model.Objects["Joints"].RemoveRange(0, 3);
+        other.SetAsActiveObject();
         var all = Solve("GetJoints");
         Assert.Equal("CSI.SAP2000.API.SapObject", Utilities.SAPObjectName);
-        Assert.Equal(10, Out(all, "Point").Count);
-        Assert.Equal(new Point3d(0, 6, 3.5), Out(all, "Point")[6]);
+        Assert.Equal(7, Out(all, "Point").Count);
+        Assert.Equal(new Point3d(0, 6, 3.5), Out(all, "Point")[3]);
         other.UnsetAsActiveObject();
     }
 
@@ -302,11 +308,13 @@ public class ComponentTests : IDisposable
     public void APassUsesTheDatabaseUnitsAndPutsThePresentUnitsBack()
     {
         running.SapModel.SetPresentUnits(EvteLin.eUnits.kip_ft_F);
-        var component = Create("GetJoints");
-        SetInput(component, "Run?", true);
-        component.ComputeData();
+        var dead = Solve("BaseReactions", null, In("LoadCaseComboName", "Dead"));
         Assert.Equal(EvteLin.eUnits.kip_ft_F, running.SapModel.GetPresentUnits());
-        Assert.Equal(new Point3d(6, 0, 3.5), Out(component, "Point")[3]);
+        Assert.Equal(new object[] { 420.0 }, Out(dead, "FZ"));
+        var idle = Create("GetJoints");
+        SetInput(idle, "Run?", false);
+        idle.ComputeData();
+        Assert.Equal(EvteLin.eUnits.kip_ft_F, running.SapModel.GetPresentUnits());
     }
 
     [Fact]
@@ -319,16 +327,6 @@ public class ComponentTests : IDisposable
         PickMode(joints, "AllJoints");
         Assert.Equal(new[] { "Run?" }, joints.Params.Input.Select(p => p.Name));
         Assert.Equal(new[] { "Ret", "NumberNames", "Name", "Point", "CSys" }, joints.Params.Output.Select(p => p.Name));
-    }
-
-    [Fact]
-    public void WithoutARunningProgramNothingIsReadAndTheComponentSaysSo()
-    {
-        running.UnsetAsActiveObject();
-        var joints = Solve("GetJoints");
-        Assert.Empty(Out(joints, "Point"));
-        Assert.NotEmpty(joints.RuntimeMessages(GH_RuntimeMessageLevel.Error));
-        Assert.Null(Utilities.SapModel);
     }
 
     [Fact]

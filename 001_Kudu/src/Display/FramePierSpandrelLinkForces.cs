@@ -438,7 +438,7 @@ namespace Kudu.Display
                     #endregion
                     #region FrameForce
                     // The plain integer from the ItemType input is cast straight to the element
-                    // item type. The input offers only 0, 1 and 2, but a wired-in value is passed
+                    // item type. The input offers 0 to 3, but a wired-in value is passed
                     // through unchecked.
                     success_i = Utilities.SapModel.Results.FrameForce(
                         name_s,
@@ -781,17 +781,19 @@ namespace Kudu.Display
             var p = new Param_Integer();
             p.Name = @"ItemType";
             p.NickName = @"IT";
-            p.Description = @"This is one of the following items in the eItemType enumeration. If this item is Objects, " +
-            @"the restraint assignment is made to the point object specified by the Name item. If this item is Group, " +
-            @"the restraint assignment is made to all point objects in the group specified by the Name item. " +
-            @"If this item is SelectedObjects, the restraint assignment is made to all selected point objects and the Name item is ignored.";
+            p.Description = @"This is one of the following items in the eItemTypeElm enumeration. If this item is ObjectElm, " +
+            @"the result request is for the element corresponding to the object specified by the Name item. If this item is Element, " +
+            @"the result request is for the element specified by the Name item. If this item is GroupElm, the result request is for " +
+            @"all elements directly or indirectly specified in the group specified by the Name item. " +
+            @"If this item is SelectionElm, the result request is for all elements directly or indirectly selected and the Name item is ignored.";
             p.Access = GH_ParamAccess.item;
             p.Optional = true;
-            // These values are passed to the API as the element item type: 0 is Objects, 1 is
-            // Group and 2 is SelectedObjects. The default is 0.
-            p.AddNamedValue("Objects, 0", 0);
-            p.AddNamedValue("Group, 1", 1);
-            p.AddNamedValue("SelectedObjects, 2", 2);
+            // These values are passed to the API as the element item type: 0 is ObjectElm, 1 is
+            // Element, 2 is GroupElm and 3 is SelectionElm. The default is 0.
+            p.AddNamedValue("ObjectElm, 0", 0);
+            p.AddNamedValue("Element, 1", 1);
+            p.AddNamedValue("GroupElm, 2", 2);
+            p.AddNamedValue("SelectionElm, 3", 3);
             p.SetPersistentData(0);
             return p;
         }

@@ -413,7 +413,7 @@ namespace Kudu.Display
                         }
                     }
                     // The integer item type is cast straight to `eItemTypeElm`. The named values
-                    // 0, 1 and 2 on the ItemType input are the only ones the input offers.
+                    // 0 to 3 on the ItemType input are the only ones the input offers.
                     RET = Utilities.SapModel.Results.FrameForce(ELM, (eItemTypeElm)ANALTYPE, ref NUMR, ref OBJNAME, ref OBJSTA, ref ELEMNAME, ref ELMSTA, ref LOADCASE, ref STEPTYPE, ref STEPNUM, ref P, ref V2, ref V3, ref T, ref M2, ref M3);
                     // `CheckRet` runs before any conversion, so a non-zero return is reported
                     // before the arrays are used.
@@ -661,20 +661,21 @@ namespace Kudu.Display
             return param;
         }
         /// <summary>
-        /// The values 0 to 2 are passed on cast to `eItemTypeElm`. 0 is also the persistent
-        /// default, so an unwired input means Objects.
+        /// The values 0 to 3 are passed on cast to `eItemTypeElm`. 0 is also the persistent
+        /// default, so an unwired input means ObjectElm.
         /// </summary>
         internal static IGH_Param ParamItemType()
         {
             var param = new Grasshopper.Kernel.Parameters.Param_Integer();
             param.Name = "ItemType";
             param.NickName = "IT";
-            param.Description = "This is one of the following items in the eItemType enumeration. If this item is Objects, the restraint assignment is made to the point object specified by the Name item. If this item is Group, the restraint assignment is made to all point objects in the group specified by the Name item. If this item is SelectedObjects, the restraint assignment is made to all selected point objects and the Name item is ignored.";
+            param.Description = "This is one of the following items in the eItemTypeElm enumeration. If this item is ObjectElm, the result request is for the element corresponding to the object specified by the Name item. If this item is Element, the result request is for the element specified by the Name item. If this item is GroupElm, the result request is for all elements directly or indirectly specified in the group specified by the Name item. If this item is SelectionElm, the result request is for all elements directly or indirectly selected and the Name item is ignored.";
             param.Access = Grasshopper.Kernel.GH_ParamAccess.item;
             param.Optional = true;
-            param.AddNamedValue("Objects, 0", 0);
-            param.AddNamedValue("Group, 1", 1);
-            param.AddNamedValue("SelectedObjects, 2", 2);
+            param.AddNamedValue("ObjectElm, 0", 0);
+            param.AddNamedValue("Element, 1", 1);
+            param.AddNamedValue("GroupElm, 2", 2);
+            param.AddNamedValue("SelectionElm, 3", 3);
             param.SetPersistentData(0);
             return param;
         }

@@ -536,14 +536,15 @@ namespace Kudu.Display
             {
                 Name = "ItemType",
                 NickName = "IT",
-                Description = "This is one of the following items in the eItemType enumeration. If this item is Objects, the restraint assignment is made to the point object specified by the Name item. If this item is Group, the restraint assignment is made to all point objects in the group specified by the Name item. If this item is SelectedObjects, the restraint assignment is made to all selected point objects and the Name item is ignored.",
+                Description = "This is one of the following items in the eItemTypeElm enumeration. If this item is ObjectElm, the result request is for the point element corresponding to the point object specified by the Name item. If this item is Element, the result request is for the point element specified by the Name item. If this item is GroupElm, the result request is for all point elements directly or indirectly specified in the group specified by the Name item. If this item is SelectionElm, the result request is for all point elements directly or indirectly selected and the Name item is ignored.",
                 Access = GH_ParamAccess.item,
                 Optional = true
             };
-            p.AddNamedValue("Objects, 0", 0);
-            p.AddNamedValue("Group, 1", 1);
-            p.AddNamedValue("SelectedObjects, 2", 2);
-            // Defaults to 0, the Objects choice, so a name alone is enough to query a single
+            p.AddNamedValue("ObjectElm, 0", 0);
+            p.AddNamedValue("Element, 1", 1);
+            p.AddNamedValue("GroupElm, 2", 2);
+            p.AddNamedValue("SelectionElm, 3", 3);
+            // Defaults to 0, the ObjectElm choice, so a name alone is enough to query a single
             // object.
             p.SetPersistentData(0);
             return p;
