@@ -109,4 +109,19 @@ Public Class HelperTests
         Assert.Equal(points.Length, x.Length)
     End Sub
 
+    <Fact>
+    Public Sub ShellDesignKeepsItsCodeAndShearWallDesignReadsThePierSummary()
+        Start("Test.Design.API")
+        Dim model As cSapModel = CType(New Helper(), cHelper).GetObject("Test.Design.API").SapModel
+        Dim code As String = Nothing
+        Assert.Equal(0, model.DesignConcreteShell.SetCode("Eurocode_2_2004"))
+        Assert.Equal(0, model.DesignConcreteShell.GetCode(code))
+        Assert.Equal("Eurocode_2_2004", code)
+        Dim s(9)() As String
+        Dim d(28)() As Double
+        Assert.Equal(0, model.DesignShearWall.GetPierSummaryResults(s(0), s(1), s(2), s(3), s(4), s(5), s(6), d(0), d(1), d(2), d(3), s(7), d(4), d(5), d(6), d(7), d(8), d(9), d(10), d(11), d(12), d(13), d(14), d(15), d(16), d(17), d(18), d(19), d(20), d(21), d(22), d(23), d(24), d(25), d(26), d(27), d(28), s(8), s(9)))
+        Assert.Equal({"P1", "P1"}, s(1))
+        Assert.Equal({0.42, 0.51}, d(3))
+    End Sub
+
 End Class

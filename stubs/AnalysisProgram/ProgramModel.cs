@@ -41,7 +41,8 @@ namespace AnalysisProgram
     /// </summary>
     class ProgramModel : cSapModel, cPointObj, cFrameObj, cAreaObj, cLinkObj, cCableObj, cTendonObj, cPointElm, cAreaElm,
         cPropArea, cPropMaterial, cPierLabel, cSpandrelLabel, cGroup, cAnalysisResults, cAnalysisResultsSetup, cAnalyze,
-        cDatabaseTables, cDesignConcreteSlab, cDesignStrip
+        cDatabaseTables, cDesignConcreteSlab, cDesignStrip, cDConcSlabACI318_14, cDesignConcreteShell, cDConcShellEurocode_2_2004,
+        cDConcShellACI350_20, cDConcreteShellDesignRequest, cDesignShearWall
     {
         static readonly CultureInfo Inv = CultureInfo.InvariantCulture;
         static readonly List<Row> None = new List<Row>();
@@ -50,6 +51,9 @@ namespace AnalysisProgram
         readonly HashSet<string> selectedForOutput = new HashSet<string>();
         HashSet<string> displayedCases, displayedCombos;
         readonly Dictionary<string, List<string[]>> editedTables = new Dictionary<string, List<string[]>>();
+        string shellDesignCode = "";
+        readonly Dictionary<(string Code, int Item), double> shellPreferences = new Dictionary<(string, int), double>();
+        readonly Dictionary<(string Area, int Item), double> shellOverwrites = new Dictionary<(string, int), double>();
 
         public ProgramModel(Model model)
         {
@@ -167,9 +171,9 @@ namespace AnalysisProgram
         #endregion
 
         #region cSapModel
-        cDesignConcreteShell cSapModel.DesignConcreteShell => null;
+        cDesignConcreteShell cSapModel.DesignConcreteShell => this;
         cDesignConcreteSlab cSapModel.DesignConcreteSlab => this;
-        cDesignShearWall cSapModel.DesignShearWall => null;
+        cDesignShearWall cSapModel.DesignShearWall => this;
         cPointObj cSapModel.PointObj => this;
         cFrameObj cSapModel.FrameObj => this;
         cAreaObj cSapModel.AreaObj => this;
@@ -192,15 +196,22 @@ namespace AnalysisProgram
         #endregion
 
         #region Objects and elements
+        /// <summary>Unless MergeOff, a joint at the place of one with the same merge number (0 when the file gives none) is that joint.</summary>
         int cPointObj.AddCartesian(double X, double Y, double Z, ref string Name, string UserName, string CSys, bool MergeOff, int MergeNumber)
         {
             if (CSys != "Global")
                 return 1;
             var joints = Rows("Joints");
+            var at = MergeOff ? null : joints.FirstOrDefault(j => I(j, "MergeNumber") == MergeNumber && new[] { D(j, "X") - X, D(j, "Y") - Y, D(j, "Z") - Z }.All(d => Math.Abs(d) < 1e-9));
+            if (at != null)
+            {
+                Name = S(at, "Name");
+                return 0;
+            }
             Name = !string.IsNullOrEmpty(UserName) && Find("Joints", UserName) == null ? UserName
                 : Enumerable.Range(1, joints.Count + 1).Select(i => i.ToString()).First(n => Find("Joints", n) == null);
             var story = Rows("Stories").FirstOrDefault(s => Math.Abs(D(s, "Elevation") - Z) < 1e-9);
-            joints.Add(new Row { ["Name"] = Name, ["X"] = X, ["Y"] = Y, ["Z"] = Z, ["Story"] = story == null ? "" : S(story, "Name") });
+            joints.Add(new Row { ["Name"] = Name, ["X"] = X, ["Y"] = Y, ["Z"] = Z, ["Story"] = story == null ? "" : S(story, "Name"), ["MergeNumber"] = MergeNumber });
             return 0;
         }
 
@@ -508,8 +519,20 @@ namespace AnalysisProgram
         }
         #endregion
 
-        #region Slab design and design strips
+        #region Slab design and design strips: nothing is designed here; the results and preferences are those the file gives
         cDesignStrip cDesignConcreteSlab.DesignStrip => this;
+        cDConcSlabACI318_14 cDesignConcreteSlab.ACI318_14 => this;
+        int cDesignConcreteSlab.StartSlabDesign() => 0;
+
+        /// <summary>The row of the item asked for, or an empty row.</summary>
+        Row Preference(string kind, int item) => Rows(kind).FirstOrDefault(r => I(r, "Item") == item) ?? new Row();
+
+        int cDConcSlabACI318_14.GetPreference(int Item, ref string textValue, ref double numericValue)
+        {
+            var p = Preference("SlabDesignPreferences", Item);
+            textValue = S(p, "TextValue"); numericValue = D(p, "NumericValue");
+            return Ret(p.Count > 0);
+        }
 
         int cDesignConcreteSlab.GetFlexureAndShear(ref string[] StoryName, ref string[] DesignStripName, ref double[] Station, ref double[] ConcWidth, ref string[] FTopCombo, ref double[] FTopMoment, ref double[] FTopArea, ref double[] FTopAMin, ref string[] FBotCombo, ref double[] FBotMoment, ref double[] FBotArea, ref double[] FBotAMin, ref double[] AxialForce, ref string[] VCombo, ref double[] VForce, ref double[] VArea, ref string[] Status, ref double[] GlobalX, ref double[] GlobalY, ref string[] Layer)
         {
@@ -522,7 +545,48 @@ namespace AnalysisProgram
             return 0;
         }
 
+        int cDesignConcreteSlab.GetSummaryResultsFlexureAndShear(ref string[] StoryName, ref string[] DesignStripName, ref string[] SpanID, ref string[] Location, ref string[] FTopCombo, ref double[] FTopMoment, ref double[] FTopArea, ref string[] FBotCombo, ref double[] FBotMoment, ref double[] FBotArea, ref string[] VCombo, ref double[] VForce, ref double[] VArea, ref string[] Status, ref string[] Layer)
+        {
+            var r = Rows("SlabDesignSummary");
+            StoryName = S(r, "StoryName"); DesignStripName = S(r, "DesignStripName"); SpanID = S(r, "SpanID"); Location = S(r, "Location");
+            FTopCombo = S(r, "FTopCombo"); FTopMoment = D(r, "FTopMoment"); FTopArea = D(r, "FTopArea"); FBotCombo = S(r, "FBotCombo"); FBotMoment = D(r, "FBotMoment"); FBotArea = D(r, "FBotArea");
+            VCombo = S(r, "VCombo"); VForce = D(r, "VForce"); VArea = D(r, "VArea"); Status = S(r, "Status"); Layer = S(r, "Layer");
+            return 0;
+        }
+
+        int cDesignConcreteSlab.GetSummaryResultsSpanDefinition(ref string[] StoryName, ref string[] DesignStripName, ref string[] SpanID, ref double[] SpanLength, ref double[] StartDist, ref double[] EndDist, ref double[] GlobalX1, ref double[] GlobalY1, ref double[] GlobalX2, ref double[] GlobalY2)
+        {
+            var r = Rows("SlabDesignSpans");
+            StoryName = S(r, "StoryName"); DesignStripName = S(r, "DesignStripName"); SpanID = S(r, "SpanID"); SpanLength = D(r, "SpanLength"); StartDist = D(r, "StartDist"); EndDist = D(r, "EndDist");
+            GlobalX1 = D(r, "GlobalX1"); GlobalY1 = D(r, "GlobalY1"); GlobalX2 = D(r, "GlobalX2"); GlobalY2 = D(r, "GlobalY2");
+            return 0;
+        }
+
         int cDesignStrip.GetNameList(ref int NumberNames, ref string[] MyName) => Names("Strips", ref NumberNames, ref MyName);
+
+        int cDesignStrip.ChangeName(string Name, string NewName)
+        {
+            var s = Find("Strips", Name);
+            if (s == null || Find("Strips", NewName) != null)
+                return 1;
+            s["Name"] = NewName;
+            Where("StripPoints", "Strip", Name).ForEach(p => p["Strip"] = NewName);
+            return 0;
+        }
+
+        int cDesignStrip.GetGUID(string Name, ref string GUID)
+        {
+            GUID = S(Get("Strips", Name, out int ret), "GUID");
+            return ret;
+        }
+
+        int cDesignStrip.SetGUID(string Name, string GUID)
+        {
+            var s = Find("Strips", Name);
+            if (s != null)
+                s["GUID"] = GUID;
+            return Ret(s != null);
+        }
 
         int cDesignStrip.Delete(string Name)
         {
@@ -543,6 +607,135 @@ namespace AnalysisProgram
             WBLeft = D(r, "WBLeft"); WBRight = D(r, "WBRight"); WALeft = D(r, "WALeft"); WARight = D(r, "WARight"); AutoWiden = r.Select(p => B(p, "AutoWiden")).ToArray();
             return ret;
         }
+
+        int cDesignStrip.GetDesignStrip(string Name, ref string[] Point, ref double[] GlobalX, ref double[] GlobalY, ref double[] GlobalZ, ref double[] WBLeft, ref double[] WBRight, ref double[] WALeft, ref double[] WARight, ref bool[] AutoWiden)
+        {
+            int designType = 0;
+            return ((cDesignStrip)this).GetDesignStrip_1(Name, ref designType, ref Point, ref GlobalX, ref GlobalY, ref GlobalZ, ref WBLeft, ref WBRight, ref WALeft, ref WARight, ref AutoWiden);
+        }
+        #endregion
+
+        #region Shell design and shear wall design: nothing is designed here; the results and rebar preferences are those the file gives, the rest what was set
+        cDConcShellEurocode_2_2004 cDesignConcreteShell.Eurocode_2_2004 => this;
+        cDConcShellACI350_20 cDesignConcreteShell.ACI350_20 => this;
+        cDConcreteShellDesignRequest cDesignConcreteShell.DesignRequest => this;
+        int cDesignConcreteShell.GetCode(ref string CodeName) { CodeName = shellDesignCode; return 0; }
+        int cDesignConcreteShell.SetCode(string CodeName) { shellDesignCode = CodeName; return 0; }
+        int cDesignConcreteShell.StartDesign() => 0;
+        int cDesignConcreteShell.ResetOverwrites() => 0;
+        int cDesignConcreteShell.DeleteResults() => 0;
+
+        /// <summary>A preference never set gives 1 and 0.</summary>
+        int cDConcShellEurocode_2_2004.GetPreference(int Item, ref double Value) => Ret(shellPreferences.TryGetValue(("Eurocode_2_2004", Item), out Value));
+        int cDConcShellEurocode_2_2004.SetPreference(int Item, double Value) { shellPreferences[("Eurocode_2_2004", Item)] = Value; return 0; }
+        int cDConcShellACI350_20.GetPreference(int Item, ref double Value) => Ret(shellPreferences.TryGetValue(("ACI350_20", Item), out Value));
+        int cDConcShellACI350_20.SetPreference(int Item, double Value) { shellPreferences[("ACI350_20", Item)] = Value; return 0; }
+
+        /// <summary>An area's item not overwritten is the program's own (ProgDet), which reads as 0 here.</summary>
+        int cDConcShellACI350_20.GetOverwrite(string Name, int Item, ref double Value, ref bool ProgDet)
+        {
+            bool known = Find("Areas", Name) != null;
+            bool set = shellOverwrites.TryGetValue((Name, Item), out Value);
+            ProgDet = known && !set;
+            return Ret(known);
+        }
+
+        int cDConcShellACI350_20.SetOverwrite(string Name, int Item, double Value, eItemType ItemType)
+        {
+            var areas = Targets("Areas", 5, Name, ItemType);
+            areas?.ForEach(a => shellOverwrites[(a, Item)] = Value);
+            return Ret(areas != null);
+        }
+
+        /// <summary>A design request names groups and load combinations; the automatic combinations are not kept, since nothing reads them.</summary>
+        int cDConcreteShellDesignRequest.Add(string RequestName, string[] GroupList, string[] ComboList, bool AutoCombo, string[] AutoComboCaseList)
+        {
+            if (Find("ShellDesignRequests", RequestName) != null || !GroupList.All(GroupExists) || !ComboList.All(m.Combos.Contains))
+                return 1;
+            Rows("ShellDesignRequests").Add(new Row { ["Name"] = RequestName, ["Groups"] = GroupList, ["Combos"] = ComboList });
+            return 0;
+        }
+
+        int cDConcreteShellDesignRequest.ChangeName(string RequestName, string NewRequestName)
+        {
+            var r = Find("ShellDesignRequests", RequestName);
+            if (r == null || Find("ShellDesignRequests", NewRequestName) != null)
+                return 1;
+            r["Name"] = NewRequestName;
+            return 0;
+        }
+
+        int cDConcreteShellDesignRequest.Delete(string RequestName) => Ret(Rows("ShellDesignRequests").RemoveAll(r => S(r, "Name") == RequestName) > 0);
+        int cDConcreteShellDesignRequest.GetRequestList(ref int NumberRequest, ref string[] RequestList) => Names("ShellDesignRequests", ref NumberRequest, ref RequestList);
+        int cDConcreteShellDesignRequest.GetGroupList(string RequestName, ref int NumberGroup, ref string[] GroupList) => RequestList(RequestName, "Groups", ref NumberGroup, ref GroupList);
+        int cDConcreteShellDesignRequest.GetComboList(string RequestName, ref int NumberCombo, ref string[] ComboList) => RequestList(RequestName, "Combos", ref NumberCombo, ref ComboList);
+        int cDConcreteShellDesignRequest.SetGroup(string RequestName, string[] GroupList) => SetRequestList(RequestName, "Groups", GroupList, GroupList.All(GroupExists));
+        int cDConcreteShellDesignRequest.SetCombo(string RequestName, string[] ComboList) => SetRequestList(RequestName, "Combos", ComboList, ComboList.All(m.Combos.Contains));
+        int cDConcreteShellDesignRequest.SetAutoCombo(string RequestName, string[] AutoComboCaseList) => Ret(Find("ShellDesignRequests", RequestName) != null);
+
+        int RequestList(string name, string key, ref int n, ref string[] list)
+        {
+            var r = Get("ShellDesignRequests", name, out int ret);
+            list = r.TryGetValue(key, out var v) ? (string[])v : new string[0];
+            n = list.Length;
+            return ret;
+        }
+
+        int SetRequestList(string name, string key, string[] list, bool known)
+        {
+            var r = Find("ShellDesignRequests", name);
+            if (r == null || !known)
+                return 1;
+            r[key] = list;
+            return 0;
+        }
+
+        int cDesignShearWall.GetPierSummaryResults(ref string[] Story, ref string[] PierLabel, ref string[] Station, ref string[] DesignType, ref string[] PierSecType, ref string[] EdgeBar, ref string[] EndBar, ref double[] BarSpacing, ref double[] ReinfPercent, ref double[] CurrPercent, ref double[] DCRatio, ref string[] PierLeg, ref double[] LegX1, ref double[] LegY1, ref double[] LegX2, ref double[] LegY2, ref double[] EdgeLeft, ref double[] EdgeRight, ref double[] AsLeft, ref double[] AsRight, ref double[] ShearAv, ref double[] StressCompLeft, ref double[] StressCompRight, ref double[] StressLimitLeft, ref double[] StressLimitRight, ref double[] CDepthLeft, ref double[] CLimitLeft, ref double[] CDepthRight, ref double[] CLimitRight, ref double[] InelasticRotDemand, ref double[] InelasticRotCapacity, ref double[] NormCompStress, ref double[] NormCompStressLimit, ref double[] CDepth, ref double[] BZoneL, ref double[] BZoneR, ref double[] BZoneLength, ref string[] WarnMsg, ref string[] ErrMsg)
+        {
+            var r = Rows("PierDesignSummary");
+            Story = S(r, "Story"); PierLabel = S(r, "PierLabel"); Station = S(r, "Station"); DesignType = S(r, "DesignType"); PierSecType = S(r, "PierSecType"); EdgeBar = S(r, "EdgeBar"); EndBar = S(r, "EndBar");
+            BarSpacing = D(r, "BarSpacing"); ReinfPercent = D(r, "ReinfPercent"); CurrPercent = D(r, "CurrPercent"); DCRatio = D(r, "DCRatio");
+            PierLeg = S(r, "PierLeg"); LegX1 = D(r, "LegX1"); LegY1 = D(r, "LegY1"); LegX2 = D(r, "LegX2"); LegY2 = D(r, "LegY2");
+            EdgeLeft = D(r, "EdgeLeft"); EdgeRight = D(r, "EdgeRight"); AsLeft = D(r, "AsLeft"); AsRight = D(r, "AsRight"); ShearAv = D(r, "ShearAv");
+            StressCompLeft = D(r, "StressCompLeft"); StressCompRight = D(r, "StressCompRight"); StressLimitLeft = D(r, "StressLimitLeft"); StressLimitRight = D(r, "StressLimitRight");
+            CDepthLeft = D(r, "CDepthLeft"); CLimitLeft = D(r, "CLimitLeft"); CDepthRight = D(r, "CDepthRight"); CLimitRight = D(r, "CLimitRight");
+            InelasticRotDemand = D(r, "InelasticRotDemand"); InelasticRotCapacity = D(r, "InelasticRotCapacity"); NormCompStress = D(r, "NormCompStress"); NormCompStressLimit = D(r, "NormCompStressLimit");
+            CDepth = D(r, "CDepth"); BZoneL = D(r, "BZoneL"); BZoneR = D(r, "BZoneR"); BZoneLength = D(r, "BZoneLength"); WarnMsg = S(r, "WarnMsg"); ErrMsg = S(r, "ErrMsg");
+            return 0;
+        }
+
+        int cDesignShearWall.GetSpandrelSummaryResults(ref string[] Story, ref string[] Spandrel, ref string[] Station, ref double[] TopRebar, ref double[] TopRebarRatio, ref string[] TopRebarCombo, ref double[] MuTop, ref double[] BotRebar, ref double[] BotRebarRatio, ref string[] BotRebarCombo, ref double[] MuBot, ref double[] AVert, ref double[] AHorz, ref string[] ShearCombo, ref double[] Vu, ref double[] ADiag, ref string[] ShearDiagCombo, ref double[] VuDiag, ref string[] WarnMsg, ref string[] ErrMsg)
+        {
+            var r = Rows("SpandrelDesignSummary");
+            Story = S(r, "Story"); Spandrel = S(r, "Spandrel"); Station = S(r, "Station");
+            TopRebar = D(r, "TopRebar"); TopRebarRatio = D(r, "TopRebarRatio"); TopRebarCombo = S(r, "TopRebarCombo"); MuTop = D(r, "MuTop");
+            BotRebar = D(r, "BotRebar"); BotRebarRatio = D(r, "BotRebarRatio"); BotRebarCombo = S(r, "BotRebarCombo"); MuBot = D(r, "MuBot");
+            AVert = D(r, "AVert"); AHorz = D(r, "AHorz"); ShearCombo = S(r, "ShearCombo"); Vu = D(r, "Vu"); ADiag = D(r, "ADiag"); ShearDiagCombo = S(r, "ShearDiagCombo"); VuDiag = D(r, "VuDiag");
+            WarnMsg = S(r, "WarnMsg"); ErrMsg = S(r, "ErrMsg");
+            return 0;
+        }
+
+        int cDesignShearWall.GetRebar(ref string[] AreaObjName, ref string[] StoryName, ref string[] PierLabel, ref string[] StationLocation, ref string[] LegID, ref double[] LeftX1, ref double[] LeftY1, ref double[] RightX2, ref double[] RightY2, ref double[] Length, ref double[] Thickness, ref double[] fc, ref double[] fy, ref double[] fys, ref string[] Flexural, ref string[] ShearAndConfinement)
+        {
+            var r = Rows("PierRebar");
+            AreaObjName = S(r, "AreaObjName"); StoryName = S(r, "StoryName"); PierLabel = S(r, "PierLabel"); StationLocation = S(r, "StationLocation"); LegID = S(r, "LegID");
+            LeftX1 = D(r, "LeftX1"); LeftY1 = D(r, "LeftY1"); RightX2 = D(r, "RightX2"); RightY2 = D(r, "RightY2"); Length = D(r, "Length"); Thickness = D(r, "Thickness");
+            fc = D(r, "fc"); fy = D(r, "fy"); fys = D(r, "fys"); Flexural = S(r, "Flexural"); ShearAndConfinement = S(r, "ShearAndConfinement");
+            return 0;
+        }
+
+        int cDesignShearWall.GetRebarPrefsPier(int Item, ref string Value) => RebarPreference("PierRebarPreferences", Item, ref Value);
+        int cDesignShearWall.GetRebarPrefsSpandrel(int Item, ref string Value) => RebarPreference("SpandrelRebarPreferences", Item, ref Value);
+
+        int RebarPreference(string kind, int item, ref string value)
+        {
+            var p = Preference(kind, item);
+            value = S(p, "Value");
+            return Ret(p.Count > 0);
+        }
+
+        /// <summary>Which combinations the strength design uses is not kept, since nothing reads it.</summary>
+        int cDesignShearWall.SetComboStrength(string Name, bool Selected) => Ret(m.Combos.Contains(Name));
         #endregion
 
         #region Database tables: edits take effect when applied; result tables (with an OutputCase field) show the cases and combinations selected for display
@@ -641,14 +834,6 @@ namespace AnalysisProgram
         int cDatabaseTables.SetPlotFunctionTracesNamedSetsSelectedForDisplay(ref string[] PlotFunctionTracesNamedSetList) => throw new NotImplementedException();
         int cDatabaseTables.GetOutputOptionsForDisplay(ref bool IsUserBaseReactionLocation, ref double UserBaseReactionX, ref double UserBaseReactionY, ref double UserBaseReactionZ, ref bool IsAllModes, ref int StartMode, ref int EndMode, ref bool IsAllBucklingModes, ref int StartBucklingMode, ref int EndBucklingMode, ref int MultistepStatic, ref int NonlinearStatic, ref int ModalHistory, ref int DirectHistory, ref int Combo) => throw new NotImplementedException();
         int cDatabaseTables.SetOutputOptionsForDisplay(bool IsUserBaseReactionLocation, double UserBaseReactionX, double UserBaseReactionY, double UserBaseReactionZ, bool IsAllModes, int StartMode, int EndMode, bool IsAllBucklingModes, int StartBucklingMode, int EndBucklingMode, int MultistepStatic, int NonlinearStatic, int ModalHistory, int DirectHistory, int Combo) => throw new NotImplementedException();
-        cDConcSlabACI318_14 cDesignConcreteSlab.ACI318_14 => throw new NotImplementedException();
-        int cDesignConcreteSlab.GetSummaryResultsFlexureAndShear(ref string[] StoryName, ref string[] DesignStripName, ref string[] SpanID, ref string[] Location, ref string[] FTopCombo, ref double[] FTopMoment, ref double[] FTopArea, ref string[] FBotCombo, ref double[] FBotMoment, ref double[] FBotArea, ref string[] VCombo, ref double[] VForce, ref double[] VArea, ref string[] Status, ref string[] Layer) => throw new NotImplementedException();
-        int cDesignConcreteSlab.GetSummaryResultsSpanDefinition(ref string[] StoryName, ref string[] DesignStripName, ref string[] SpanID, ref double[] SpanLength, ref double[] StartDist, ref double[] EndDist, ref double[] GlobalX1, ref double[] GlobalY1, ref double[] GlobalX2, ref double[] GlobalY2) => throw new NotImplementedException();
-        int cDesignConcreteSlab.StartSlabDesign() => throw new NotImplementedException();
-        int cDesignStrip.ChangeName(string Name, string NewName) => throw new NotImplementedException();
-        int cDesignStrip.GetDesignStrip(string Name, ref string[] Point, ref double[] GlobalX, ref double[] GlobalY, ref double[] GlobalZ, ref double[] WBLeft, ref double[] WBRight, ref double[] WALeft, ref double[] WARight, ref bool[] AutoWiden) => throw new NotImplementedException();
-        int cDesignStrip.GetGUID(string Name, ref string GUID) => throw new NotImplementedException();
-        int cDesignStrip.SetGUID(string Name, string GUID) => throw new NotImplementedException();
         #endregion
     }
 }
