@@ -220,13 +220,15 @@ public class ComponentTests : IDisposable
     }
 
     [Fact]
-    public void DrawTendonsAddsTheTendonToTheModel()
+    public void DrawTendonsAddsEachCurvesTendonToTheModel()
     {
         RhinoDoc.ActiveDoc.ModelUnitSystem = UnitSystem.Millimeters;
         var curve = new PolylineCurve(new[] { new Point3d(0, 4500, 3400), new Point3d(6000, 4500, 3400) });
-        Solve("DrawTendons", null, In("Curve", curve), In("Name", "T2"));
+        var other = new PolylineCurve(new[] { new Point3d(0, 1000, 3400), new Point3d(6000, 1000, 3400) });
+        Solve("DrawTendons", null, In("Curve", curve, other), In("Name", "T2", "T3"));
         var table = running.Model.Tables["Tendon Object Connectivity"];
         Assert.Contains(table.Records, r => r[0] == "T2" && r[8] == "6");
+        Assert.Contains(table.Records, r => r[0] == "T3" && r[9] == "1");
     }
 
     [Fact]

@@ -135,8 +135,9 @@ namespace Grasshopper.Kernel
         }
 
         /// <summary>
-        /// One solution: the inputs collect their data, then BeforeSolveInstance, SolveInstance
-        /// (skipped with a warning when a required input has no data) and AfterSolveInstance.
+        /// One solution: the inputs collect their data, then BeforeSolveInstance, SolveInstance once
+        /// per item of the longest item input (skipped with a warning when a required input has no
+        /// data; an exception becomes an error message) and AfterSolveInstance.
         /// </summary>
         public void ComputeData()
         {
@@ -147,7 +148,9 @@ namespace Grasshopper.Kernel
             if (empty != null)
                 AddRuntimeMessage(GH_RuntimeMessageLevel.Warning, "Input parameter " + empty.NickName + " failed to collect data");
             else
-                SolveInstance(new GH_DataAccess(this));
+                for (int i = 0; i < Params.Input.Where(p => p.Access == GH_ParamAccess.item).Select(p => p.VolatileData.Count).Concat(new[] { 1 }).Max(); i++)
+                    try { SolveInstance(new GH_DataAccess(this, i)); }
+                    catch (Exception e) { AddRuntimeMessage(GH_RuntimeMessageLevel.Error, e.Message); }
             AfterSolveInstance();
         }
 

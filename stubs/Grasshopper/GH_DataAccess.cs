@@ -9,20 +9,28 @@ using Rhino.Geometry;
 
 namespace Grasshopper.Kernel.Data
 {
-    /// <summary>Reads the inputs' volatile data and writes the outputs' for one SolveInstance call.</summary>
+    /// <summary>Reads the inputs' volatile data and writes the outputs' for one SolveInstance call: one pass, of the given iteration.</summary>
     internal class GH_DataAccess : IGH_DataAccess
     {
         readonly GH_Component component;
+        readonly int iteration;
+        readonly int[] starts;
 
-        public GH_DataAccess(GH_Component component) { this.component = component; }
+        /// <summary>Each output keeps what the earlier passes set; this pass's data goes after it.</summary>
+        public GH_DataAccess(GH_Component component, int iteration)
+        {
+            this.component = component;
+            this.iteration = iteration;
+            starts = component.Params.Output.Select(p => p.VolatileData.Count).ToArray();
+        }
 
         static int IndexOf(List<IGH_Param> list, string name) => list.FindIndex(p => p.Name == name);
 
-        /// <summary>An item input gives its first value.</summary>
+        /// <summary>An item input gives the pass's value; a shorter input repeats its last.</summary>
         public bool GetData<T>(int index, ref T destination)
         {
             var data = component.Params.Input[index].VolatileData;
-            if (data.Count == 0 || !GH_Cast.To(component, data[0], out T value)) return false;
+            if (data.Count == 0 || !GH_Cast.To(component, data[Math.Min(iteration, data.Count - 1)], out T value)) return false;
             destination = value;
             return true;
         }
@@ -50,7 +58,7 @@ namespace Grasshopper.Kernel.Data
         public void SetDataList(int index, IEnumerable data)
         {
             var output = component.Params.Output[index].VolatileData;
-            output.Clear();
+            output.RemoveRange(starts[index], output.Count - starts[index]);
             output.AddRange(data.Cast<object>());
         }
 
