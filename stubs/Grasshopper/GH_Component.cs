@@ -143,12 +143,13 @@ namespace Grasshopper.Kernel
         {
             ClearData();
             foreach (var param in Params.Input) param.CollectData();
+            var passes = Params.Input.Where(p => p.Access == GH_ParamAccess.item).Select(p => p.VolatileData.Count).Concat(new[] { 1 }).Max();
             BeforeSolveInstance();
             var empty = Params.Input.FirstOrDefault(p => !p.Optional && p.VolatileData.Count == 0);
             if (empty != null)
                 AddRuntimeMessage(GH_RuntimeMessageLevel.Warning, "Input parameter " + empty.NickName + " failed to collect data");
             else
-                for (int i = 0; i < Params.Input.Where(p => p.Access == GH_ParamAccess.item).Select(p => p.VolatileData.Count).Concat(new[] { 1 }).Max(); i++)
+                for (int i = 0; i < passes; i++)
                     try { SolveInstance(new GH_DataAccess(this, i)); }
                     catch (Exception e) { AddRuntimeMessage(GH_RuntimeMessageLevel.Error, e.Message); }
             AfterSolveInstance();
