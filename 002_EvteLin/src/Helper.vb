@@ -137,7 +137,7 @@ Public Class Helper
         Dim appInstanceStr As String = Guid.NewGuid().ToString
         Dim eventName As String = Guid.NewGuid().ToString
         ' The event is created before the process starts so the child can open it by the name
-        ' passed on its command line. WaitOne has no timeout and blocks until the child signals.
+        ' passed on its command line. The wait ends when the child signals or when it has exited.
         Dim startUpEvent As New EventWaitHandle(False, EventResetMode.AutoReset, eventName)
         Dim p As New System.Diagnostics.Process
         With p.StartInfo
@@ -151,13 +151,19 @@ Public Class Helper
             .UseShellExecute = False
             ' The argument layout is "<instance guid>" "<event guid>" "<assembly name>" /A.
             .Arguments = """" & appInstanceStr & """ """ & eventName & """ """ & assemblyName & """ /A"
-            .EnvironmentVariables.Add("CSI_VERSION_API", versionNumber)
+            ' Set, not added, so a value this process already has is replaced.
+            .EnvironmentVariables("CSI_VERSION_API") = versionNumber
             ' The child starts in its own install folder, not the caller's.
             .WorkingDirectory = System.IO.Path.GetDirectoryName(fullPath)
         End With
         p.Start()
-        startUpEvent.WaitOne()
-        Return p.Id
+        While Not startUpEvent.WaitOne(100)
+            If p.HasExited Then Exit While
+        End While
+        startUpEvent.Dispose()
+        Dim pid As Integer = p.Id
+        p.Dispose()
+        Return pid
     End Function
 
     Private Function ShellOutV1(fullPath As String) As Integer
@@ -197,7 +203,9 @@ Public Class Helper
                 Thread.Sleep(100)
             End While
         End If
-        Return p.Id
+        Dim pid As Integer = p.Id
+        p.Dispose()
+        Return pid
     End Function
 
     Private Function StartAPIWrapper(fullPath As String) As cOAPI
@@ -382,21 +390,22 @@ Public Class Helper
                                                         ' identical LocalPath.
                                                         If pathCodeBase Is Nothing Then pathCodeBase = keySingleVersion.GetValue("")
                                                         If pathCodeBase IsNot Nothing Then
-                                                            ' Convert the CodeBase URI to a local OS path
-                                                            Dim codeBaseUri As New System.Uri(CStr(pathCodeBase))
-                                                            Dim pathDLL As String = codeBaseUri.LocalPath
+                                                            ' Convert the CodeBase URI to a local OS path; a value
+                                                            ' that is no URI gives "", which drops the entry.
+                                                            Dim codeBaseUri As System.Uri = Nothing
+                                                            Dim pathDLL As String = If(System.Uri.TryCreate(CStr(pathCodeBase), UriKind.Absolute, codeBaseUri), codeBaseUri.LocalPath, "")
                                                             If IO.File.Exists(pathDLL) Then
                                                                 ' Parse and record the version that the path registers for
                                                                 Dim parsed As Boolean = True
                                                                 ' Each subkey name is a dotted version. Missing
                                                                 ' parts become 0, for example "24.1" gives
-                                                                ' (24,1,0,0). A non-numeric part drops the whole
-                                                                ' entry.
+                                                                ' (24,1,0,0). A non-numeric part, or a fifth part,
+                                                                ' drops the whole entry.
                                                                 Dim versionParts As String() = singleVersion.Split("."c)
                                                                 Dim versionPartsLength As Integer = versionParts.Length
                                                                 Dim versionTuple(3) As Integer
                                                                 For q As Integer = 0 To versionPartsLength - 1
-                                                                    If Not Integer.TryParse(versionParts(q), versionTuple(q)) Then
+                                                                    If q > 3 OrElse Not Integer.TryParse(versionParts(q), versionTuple(q)) Then
                                                                         parsed = False
                                                                     End If
                                                                 Next

@@ -44,7 +44,7 @@ Public Class HelperTests
     End Sub
 
     <Fact>
-    Public Sub CreateObjectGivesNothingForAMissingFileOrAnUnknownExecutable()
+    Public Sub CreateObjectGivesNothingForAMissingFileAnUnknownExecutableOrAProgramThatEndsAtStart()
         Dim helper As cHelper = New Helper()
         Dim folder As String = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString())
         Directory.CreateDirectory(folder)
@@ -53,6 +53,15 @@ Public Class HelperTests
         Assert.Null(helper.CreateObject(Path.Combine(folder, "Missing.exe")))
         Assert.Null(helper.CreateObject(unknown))
         Assert.Null(helper.CreateObjectProgID("Test.NotInstalled.API"))
+        ' This assembly, product version 22.0.0, takes the event-signalled launch and ends at once:
+        ' it has no entry point. The variable the launch sets is already set here.
+        Dim ending As String = Path.Combine(folder, "ETABS.exe")
+        File.Copy(GetType(HelperTests).Assembly.Location, ending)
+        Environment.SetEnvironmentVariable("CSI_VERSION_API", "0")
+        Dim launch = Task.Run(Function() helper.CreateObject(ending))
+        Assert.True(launch.Wait(60000))
+        Assert.Null(launch.Result)
+        Environment.SetEnvironmentVariable("CSI_VERSION_API", Nothing)
     End Sub
 
     <Fact>
