@@ -227,8 +227,11 @@ public class ComponentTests : IDisposable
         var other = new PolylineCurve(new[] { new Point3d(0, 1000, 3400), new Point3d(6000, 1000, 3400) });
         Solve("DrawTendons", null, In("Curve", curve, other), In("Name", "T2", "T3"));
         var table = running.Model.Tables["Tendon Object Connectivity"];
-        Assert.Contains(table.Records, r => r[0] == "T2" && r[8] == "6");
+        Assert.Contains(table.Records, r => r[0] == "T2" && r[8] == "6" && r[17] == "0.6");
         Assert.Contains(table.Records, r => r[0] == "T3" && r[9] == "1");
+        int records = table.Records.Count;
+        Solve("DrawTendons", null, In("Curve", curve), In("Name", "T2"));
+        Assert.Equal(records, running.Model.Tables["Tendon Object Connectivity"].Records.Count);
     }
 
     [Fact]
@@ -236,7 +239,8 @@ public class ComponentTests : IDisposable
     {
         var curve = new PolylineCurve(new[] { new Point3d(0, 1, 3.5), new Point3d(6, 1, 3.5) });
         Solve("DrawDesignStrips", null, In("Curve", curve), In("Name", "CSA2"));
-        Assert.Contains(running.Model.Tables["Strip Object Connectivity"].Records, r => r[0] == "CSA2");
+        Solve("DrawDesignStrips", null, In("Curve", curve), In("Name", "CSA2"));
+        Assert.Single(running.Model.Tables["Strip Object Connectivity"].Records, r => r[0] == "CSA2");
         Assert.Contains(running.Model.Tables["Concrete Slab Design Overwrites - Strip Based"].Records, r => r[0] == "CSA2");
     }
 
@@ -251,7 +255,8 @@ public class ComponentTests : IDisposable
     [Fact]
     public void AssignShellUniformLoadSetsEditsTheAssignmentTable()
     {
-        Solve("AssignShellUniformLoadSets", null, In("UniqueName", "F1"), In("LoadSet", "Roof"));
+        var assign = Solve("AssignShellUniformLoadSets", null, In("UniqueName", "F1"), In("LoadSet", "Roof"));
+        Assert.Equal(0, Out(assign, "Ret").Single());
         Assert.Contains(running.Model.Tables["Area Load Assignments - Uniform Load Sets"].Records, r => r[1] == "Roof");
     }
 
@@ -285,6 +290,9 @@ public class ComponentTests : IDisposable
         RhinoDoc.ActiveDoc.ModelUnitSystem = UnitSystem.Millimeters;
         Assert.Equal(new Point3d(6000, 0, 3500), Out(Solve("GetJoints"), "Point")[3]);
         Assert.Equal(0.355, (double)Out(Solve("GetMaterialProperties"), "Fy")[1], 9);
+        Assert.Equal(400, (double)Out(Solve("GetPiers", null, In("Name", "P1")), "WidthBot")[0], 9);
+        Assert.Equal(600, (double)Out(Solve("GetSpandrels", null, In("Name", "S1")), "DepthLeft")[0], 9);
+        Assert.Equal(3000, (double)Out(Solve("GetFrameLoadAssigns", null, In("Name", "B1")), "Dist").Single(), 9);
         var dead = Solve("BaseReactions", null, In("LoadCaseComboName", "Dead"));
         Assert.Equal(new object[] { -1260000.0 }, Out(dead, "MY"));
         Assert.Equal(new Point3d(3000, 3000, 0), Out(dead, "Point").Single());

@@ -168,6 +168,20 @@ namespace AnalysisProgram
             ret = Ret(m.Tables.TryGetValue(key ?? "", out var table));
             return table ?? new Table { Version = 0 };
         }
+
+        /// <summary>The tables whose records belong to an object of a kind, named in their first field.</summary>
+        static readonly Dictionary<string, string> ObjectTables = new Dictionary<string, string>
+        {
+            ["Tendon Object Connectivity"] = "Tendons", ["Strip Object Connectivity"] = "Strips",
+            ["Concrete Slab Design Overwrites - Strip Based"] = "Strips",
+        };
+
+        /// <summary>A deleted object's records leave its tables.</summary>
+        void RemoveRecords(string kind, ICollection<string> names)
+        {
+            foreach (var key in ObjectTables.Where(t => t.Value == kind).Select(t => t.Key).Where(m.Tables.ContainsKey))
+                m.Tables[key].Records.RemoveAll(r => names.Contains(r[0]));
+        }
         #endregion
 
         #region cSapModel
@@ -288,6 +302,7 @@ namespace AnalysisProgram
             Rows("Tendons").RemoveAll(r => tendons.Contains(S(r, "Name")));
             Rows("TendonPoints").RemoveAll(r => tendons.Contains(S(r, "Tendon")));
             Rows("Groups").RemoveAll(r => I(r, "ObjectType") == 4 && tendons.Contains(S(r, "ObjectName")));
+            RemoveRecords("Tendons", tendons);
             return 0;
         }
 
@@ -594,6 +609,7 @@ namespace AnalysisProgram
                 return 1;
             Rows("Strips").RemoveAll(r => S(r, "Name") == Name);
             Rows("StripPoints").RemoveAll(r => S(r, "Strip") == Name);
+            RemoveRecords("Strips", new[] { Name });
             return 0;
         }
 
@@ -767,7 +783,13 @@ namespace AnalysisProgram
         int cDatabaseTables.ApplyEditedTables(bool FillImportLog, ref int NumFatalErrors, ref int NumErrorMsgs, ref int NumWarnMsgs, ref int NumInfoMsgs, ref string ImportLog)
         {
             foreach (var edit in editedTables)
+            {
                 m.Tables[edit.Key].Records = edit.Value;
+                // A record of an object not in the model adds the object.
+                if (ObjectTables.TryGetValue(edit.Key, out var kind))
+                    foreach (var name in edit.Value.Select(r => r[0]).Distinct().Where(n => Find(kind, n) == null))
+                        Rows(kind).Add(new Row { ["Name"] = name });
+            }
             ImportLog = FillImportLog ? string.Join(Environment.NewLine, editedTables.Select(e => e.Key + ": " + e.Value.Count + " records")) : "";
             NumFatalErrors = NumErrorMsgs = NumWarnMsgs = NumInfoMsgs = 0;
             editedTables.Clear();

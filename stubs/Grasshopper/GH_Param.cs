@@ -19,6 +19,9 @@ namespace Grasshopper.Kernel
         void CollectData();
         void ClearData();
         void ClearRuntimeMessages();
+
+        /// <summary>Adds a value to an output outside SolveInstance; the data here is one flat list, so path and index are not used.</summary>
+        void AddVolatileData(Data.GH_Path path, int index, object data);
     }
 
     public abstract class GH_Param : GH_ActiveObject, IGH_Param
@@ -43,6 +46,17 @@ namespace Grasshopper.Kernel
             VolatileData.Clear();
             ClearRuntimeMessages();
         }
+
+        public void AddVolatileData(Data.GH_Path path, int index, object data) => VolatileData.Add(data);
+    }
+}
+
+namespace Grasshopper.Kernel.Data
+{
+    /// <summary>A branch of a data tree; an output here holds one flat list, so it names no branch.</summary>
+    public class GH_Path
+    {
+        public GH_Path(params int[] indices) { }
     }
 }
 

@@ -1,5 +1,6 @@
 using EvteLin;
 using Grasshopper.Kernel;
+using Grasshopper.Kernel.Data;
 using Rhino.Geometry;
 using System;
 using System.Collections.Generic;
@@ -21,9 +22,6 @@ namespace Kudu.Display
             Utility.GetRhinoDocUnitSystemName();
         }
 
-        /// <summary>
-        /// The Ret output is registered but never set, so it stays empty.
-        /// </summary>
         public override GH_Exposure Exposure => GH_Exposure.secondary;
 
         protected override void RegisterInputParams(GH_InputParamManager pManager)
@@ -59,8 +57,8 @@ namespace Kudu.Display
         }
 
         /// <summary>
-        /// Appends the queued assignments to the existing table rows and applies the edits once,
-        /// with validation errors ignored.
+        /// Appends the queued assignments to the existing table rows and applies the edits once;
+        /// Ret is 0 when every call returned 0.
         /// </summary>
         protected override void AfterSolveInstance()
         {
@@ -71,6 +69,7 @@ namespace Kudu.Display
                 return;
             }
 
+            int ret = 0;
             if (tableDataAppendix != null && tableDataAppendix.Count() != 0)
             {
                 // set new area uniform load set assignments
@@ -81,14 +80,14 @@ namespace Kudu.Display
                 int NumberFields = 0;
                 string[] FieldsKeysIncluded = new string[0];
 
-                Kudu.Utilities.SapModel.DatabaseTables.GetTableForEditingArray(TableKey, GroupName,
+                ret |= Kudu.Utilities.SapModel.DatabaseTables.GetTableForEditingArray(TableKey, GroupName,
                     ref NumberGroupsFiltered, ref FilteredGroups, ref NumberFields, ref FieldsKeysIncluded);
 
                 FieldsKeysIncluded = FieldsKeysIncluded.Concat(tableDataAppendix.ToArray()).ToArray();
 
                 NumberFields += numberRecordsToAppend;
 
-                Kudu.Utilities.SapModel.DatabaseTables.SetTableForEditingArray(TableKey, ref NumberGroupsFiltered,
+                ret |= Kudu.Utilities.SapModel.DatabaseTables.SetTableForEditingArray(TableKey, ref NumberGroupsFiltered,
                     ref FilteredGroups, NumberFields, ref FieldsKeysIncluded);
             }
 
@@ -102,10 +101,12 @@ namespace Kudu.Display
                 int numberInformationMessages = 0;
                 string importLog = null;
 
-                Kudu.Utilities.SapModel.DatabaseTables.ApplyEditedTables(
+                ret |= Kudu.Utilities.SapModel.DatabaseTables.ApplyEditedTables(
                         ignoreValidationErrors,
                         ref numberFatalErrors, ref numberErrors, ref numberWarnings, ref numberInformationMessages,
                         ref importLog);
+                Kudu.Utilities.CheckRet(ret);
+                Params.Output[0].AddVolatileData(new GH_Path(0), 0, ret);
             }
         }
 

@@ -51,8 +51,8 @@ namespace Kudu.Display
         }
 
         /// <summary>
-        /// Names of strips drawn in this run. It is reset before each run and checked before
-        /// drawing, but nothing in the code shown ever adds to it.
+        /// Names of the strips in the model when the run began. A strip of the same name is
+        /// deleted before it is drawn again.
         /// </summary>
         List<string> names;
         /// <summary>
@@ -90,6 +90,10 @@ namespace Kudu.Display
             }
 
             names = new List<string>();
+            int numberNames = 0;
+            string[] stripNames = new string[0];
+            Kudu.Utilities.SapModel.DesignConcreteSlab.DesignStrip.GetNameList(ref numberNames, ref stripNames);
+            names.AddRange(stripNames);
 
             tableDataAppendixA = new List<string>();
             numberRecordsToAppendA = 0;
@@ -156,8 +160,8 @@ namespace Kudu.Display
                     ref FilteredGroups, NumberFields, ref FieldsKeysIncluded);
             }
 
-            // Applies the edits only when one of the tables changed. Validation errors are
-            // ignored, and the returned counts and log are not checked.
+            // Applies the edits only when one of the tables changed. Errors in the import show
+            // its log as an error message.
             if ((tableDataAppendixA != null && tableDataAppendixA.Count() != 0) ||
                 (tableDataAppendixB != null && tableDataAppendixB.Count() != 0))
             {
@@ -173,6 +177,8 @@ namespace Kudu.Display
                         ignoreValidationErrors,
                         ref numberFatalErrors, ref numberErrors, ref numberWarnings, ref numberInformationMessages,
                         ref importLog);
+                if (numberFatalErrors + numberErrors > 0)
+                    AddRuntimeMessage(GH_RuntimeMessageLevel.Error, importLog);
             }
         }
 

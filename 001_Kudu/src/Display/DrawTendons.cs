@@ -58,6 +58,11 @@ namespace Kudu.Display
             numberRecordsToAppend = 0;
 
             names = new List<string>();
+            // The tendons already in the model: one of the same name is deleted before it is redrawn.
+            int numberNames = 0;
+            string[] tendonNames = new string[0];
+            Kudu.Utilities.SapModel.TendonObj.GetNameList(ref numberNames, ref tendonNames);
+            names.AddRange(tendonNames);
         }
 
         /// <summary>
@@ -108,6 +113,8 @@ namespace Kudu.Display
                         ignoreValidationErrors,
                         ref numberFatalErrors, ref numberErrors, ref numberWarnings, ref numberInformationMessages,
                         ref importLog);
+                if (numberFatalErrors + numberErrors > 0)
+                    AddRuntimeMessage(GH_RuntimeMessageLevel.Error, importLog);
             }
         }
 
@@ -135,8 +142,8 @@ namespace Kudu.Display
             DA.GetData(2, ref name);
             DA.GetData(3, ref layer);
 
-            // Deletes a tendon of the same name before redrawing. This check depends on names,
-            // which is only reset here and never added to.
+            // Deletes a tendon of the same name before redrawing. names holds the tendons that
+            // were in the model when the solution began.
             if (names.Contains(name))
                 Kudu.Utilities.SapModel.TendonObj.Delete(name, eItemType.Objects);
 
@@ -147,9 +154,10 @@ namespace Kudu.Display
             string anchorAtEndByGroupName = "None";
             string prestressProperties = "Linear";
             double prestress = 1;
-            // Despite its name, this holds the full length of the curve in document units. Each
+            // Despite its name, this holds the full length of the curve in the model's units. Each
             // CGS location is a tenth of it, so a 30-unit curve gives 3 at both ends.
             double cgsAtLastPoint = curve.GetLength();
+            Kudu.Utilities.ConvertToDefaultUnits(ref cgsAtLastPoint, Utility.Unit.AbsoluteDistance);
 
             double cgsFirstPointLocation = cgsAtLastPoint / 10;
             double cgsLastPointLocation = cgsAtLastPoint / 10;

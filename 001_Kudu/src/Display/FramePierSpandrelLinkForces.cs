@@ -934,9 +934,7 @@ namespace Kudu.Display
         }
         internal static IGH_Param PointElm()
         {
-            // This is an integer parameter, although the API fills a string array. Element names
-            // that are not whole numbers may fail to convert.
-            var p = new Param_Integer();
+            var p = new Param_String();
             p.Name = @"PointElm";
             p.NickName = @"PE";
             p.Description = @"This is a list that includes the point element name associated with each result.";

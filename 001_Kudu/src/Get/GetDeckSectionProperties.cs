@@ -125,6 +125,7 @@ namespace Kudu.Get
             {
                 // Get values from the current iteration.
                 int retCurrent = Utilities.SapModel.PropArea.GetDeck(MyName[j], ref DeckType, ref ShellType, ref MatProp, ref Thickness, ref color, ref notes, ref GUID);
+                Utilities.ConvertFromDefaultUnits(ref Thickness, Utilities.Unit.AbsoluteDistance);
 
                 // Convert enum output types to strings.
                 string ST = null;

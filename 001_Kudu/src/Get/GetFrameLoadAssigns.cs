@@ -337,15 +337,17 @@ namespace Kudu.Get
             {
                 case Mode.Point:
                     double[] distance = new double[0];
-                    if (!DA.GetData(1, ref name)) return;
+                    bool namedPoint = DA.GetData(1, ref name);
                     // ItemType is optional. If it has no data, the default of 0 is kept, and it is
                     // cast directly to eItemType: 0 for Object, 1 for Group, 2 for
-                    // SelectedObjects.
+                    // SelectedObjects, which needs no name.
                     int itemTypePoint = 0; DA.GetData(2, ref itemTypePoint);
+                    if (!namedPoint && itemTypePoint != 2) return;
                     ret = Utilities.SapModel.FrameObj.GetLoadPoint(name, ref numberItems, ref frameName, ref loadPat, ref myType, ref csys, ref dir, ref relDist, ref distance, ref value, (EvteLin.eItemType)itemTypePoint);
                     // Values are converted even when ret is nonzero; numberItems then bounds the
                     // loop, so an unfilled result leaves zero items to convert.
                     Utilities.CheckRet(ret);
+                    Utilities.ConvertFromDefaultUnits(ref distance, Utilities.Unit.AbsoluteDistance);
 
                     // Conversion depends on each load's type. Type 1 is converted as force and
                     // type 2 as moment; any other type code passes through unconverted.
@@ -388,10 +390,13 @@ namespace Kudu.Get
                     double[] dist2 = new double[0];
                     double[] val1 = new double[0];
                     double[] val2 = new double[0];
-                    if (!DA.GetData(1, ref name)) return;
+                    bool namedDist = DA.GetData(1, ref name);
                     int itemTypeDist = 0; DA.GetData(2, ref itemTypeDist);
+                    if (!namedDist && itemTypeDist != 2) return;
                     ret = Utilities.SapModel.FrameObj.GetLoadDistributed(name, ref numberItems, ref frameName, ref loadPat, ref myType, ref csys, ref dir, ref relDist1, ref relDist2, ref dist1, ref dist2, ref val1, ref val2, (EvteLin.eItemType)itemTypeDist);
                     Utilities.CheckRet(ret);
+                    Utilities.ConvertFromDefaultUnits(ref dist1, Utilities.Unit.AbsoluteDistance);
+                    Utilities.ConvertFromDefaultUnits(ref dist2, Utilities.Unit.AbsoluteDistance);
 
                     // Distributed values are per length, so they are converted with the force per
                     // length and moment per length factors. Start and end values are always
@@ -434,8 +439,9 @@ namespace Kudu.Get
                 /// Returns a count of the temperature load assigned to a frame object, and optionally returns the name of the load pattern and the value of the temperature load.
                 /// </summary>
                 case Mode.Temperature:
-                    if (!DA.GetData(1, ref name)) return;
+                    bool namedTemp = DA.GetData(1, ref name);
                     int itemTypeTemp = 0; DA.GetData(2, ref itemTypeTemp);
+                    if (!namedTemp && itemTypeTemp != 2) return;
                     // The array is reset here even though it is declared above, so each run starts
                     // from an empty array before the API fills it.
                     patternName = new string[0];
@@ -560,7 +566,7 @@ namespace Kudu.Get
             {
                 Name = "Dist",
                 NickName = "D",
-                Description = "This is the distance from the I-End of the frame object to the start of the distributed load. This may be a relative distance (0 <= Dist1 <= 1) or an actual distance, depending on the value of the RelDist item. [L] when RelDist is False.",
+                Description = "This is the actual distance from the I-End of the frame object to the location where the point load is applied. [L]",
                 Access = GH_ParamAccess.list
             };
             return param;
@@ -589,11 +595,11 @@ namespace Kudu.Get
         }
         internal static IGH_Param RelDist()
         {
-            var param = new Param_Boolean()
+            var param = new Param_Number()
             {
                 Name = "RelDist",
                 NickName = "R",
-                Description = "If this item is True, the specified Dist item is a relative distance, otherwise it is an actual distance.",
+                Description = "This is the relative distance from the I-End of the frame object to the location where the point load is applied.",
                 Access = GH_ParamAccess.list
             };
             return param;
@@ -624,7 +630,7 @@ namespace Kudu.Get
             {
                 Name = "Dist1",
                 NickName = "D",
-                Description = "This is the distance from the I-End of the frame object to the start of the distributed load. This may be a relative distance (0 <= Dist1 <= 1) or an actual distance, depending on the value of the RelDist item. [L] when RelDist is False.",
+                Description = "This is the actual distance from the I-End of the frame object to the start of the distributed load. [L]",
                 Access = GH_ParamAccess.list
             };
             return param;
@@ -635,7 +641,7 @@ namespace Kudu.Get
             {
                 Name = "Dist2",
                 NickName = "D",
-                Description = "This is the distance from the I-End of the frame object to the start of the distributed load. This may be a relative distance (0 <= Dist1 <= 1) or an actual distance, depending on the value of the RelDist item. [L] when RelDist is False.",
+                Description = "This is the actual distance from the I-End of the frame object to the end of the distributed load. [L]",
                 Access = GH_ParamAccess.list
             };
             return param;
@@ -664,7 +670,7 @@ namespace Kudu.Get
         }
         internal static IGH_Param PatternName()
         {
-            var param = new Param_Number()
+            var param = new Param_String()
             {
                 Name = "PatternName",
                 NickName = "P",

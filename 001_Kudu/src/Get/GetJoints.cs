@@ -342,6 +342,7 @@ namespace Kudu.Get
                     ConvertFromDefaultUnits(ref y, Unit.AbsoluteDistance);
                     ConvertFromDefaultUnits(ref z, Unit.AbsoluteDistance);
                     var point = new Point3d(x, y, z);
+                    nameCount = ret == 0 ? 1 : 0;
 
                     DA.SetData(0, ret);
                     DA.SetData(1, nameCount);

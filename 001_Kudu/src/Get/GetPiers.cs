@@ -137,8 +137,12 @@ namespace Kudu.Get
             // Check and set outputs
             Utilities.CheckRet(ret);
 
-            // Only the end coordinates are converted. Widths and thicknesses are output as the API
-            // returns them. For example, a factor of 1000 turns a z of 3.5 into 3500.
+            // Widths, thicknesses and end coordinates are converted. For example, a factor of
+            // 1000 turns a z of 3.5 into 3500.
+            Utilities.ConvertFromDefaultUnits(ref widthBot, Utilities.Unit.AbsoluteDistance);
+            Utilities.ConvertFromDefaultUnits(ref thicknessBot, Utilities.Unit.AbsoluteDistance);
+            Utilities.ConvertFromDefaultUnits(ref widthTop, Utilities.Unit.AbsoluteDistance);
+            Utilities.ConvertFromDefaultUnits(ref thicknessTop, Utilities.Unit.AbsoluteDistance);
             Utilities.ConvertFromDefaultUnits(ref xi, Utilities.Unit.AbsoluteDistance);
             Utilities.ConvertFromDefaultUnits(ref yi, Utilities.Unit.AbsoluteDistance);
             Utilities.ConvertFromDefaultUnits(ref zi, Utilities.Unit.AbsoluteDistance);

@@ -95,8 +95,12 @@ namespace Kudu.Get
             var ret = Utilities.SapModel.SpandrelLabel.GetSectionProperties(name, ref numberStories, ref storyName, ref numAreaObjs, ref numLineObjs, ref length, ref depthLeft, ref thickLeft, ref depthRight, ref thickRight, ref matProp, ref x1, ref y1, ref z1, ref x2, ref y2, ref z2);
             Utilities.CheckRet(ret);
 
-            // Only the end coordinates are converted to document units. Length, depths and
-            // thicknesses are passed on as the API returns them.
+            // Length, depths, thicknesses and end coordinates are converted to document units.
+            Utilities.ConvertFromDefaultUnits(ref length, Utilities.Unit.AbsoluteDistance);
+            Utilities.ConvertFromDefaultUnits(ref depthLeft, Utilities.Unit.AbsoluteDistance);
+            Utilities.ConvertFromDefaultUnits(ref depthRight, Utilities.Unit.AbsoluteDistance);
+            Utilities.ConvertFromDefaultUnits(ref thickLeft, Utilities.Unit.AbsoluteDistance);
+            Utilities.ConvertFromDefaultUnits(ref thickRight, Utilities.Unit.AbsoluteDistance);
             Utilities.ConvertFromDefaultUnits(ref x1, Utilities.Unit.AbsoluteDistance);
             Utilities.ConvertFromDefaultUnits(ref y1, Utilities.Unit.AbsoluteDistance);
             Utilities.ConvertFromDefaultUnits(ref z1, Utilities.Unit.AbsoluteDistance);
