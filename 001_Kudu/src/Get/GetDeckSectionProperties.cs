@@ -66,11 +66,11 @@ namespace Kudu.Get
 
         protected override void SolveInstance(IGH_DataAccess DA)
         {
-            bool produce = false;
+            bool run = false;
             // Nothing is read from the model unless Run? is supplied and true, so the component
             // can sit idle on the canvas.
-            if (!DA.GetData("Run?", ref produce)) { return; }
-            if (!produce) { return; }
+            if (!DA.GetData("Run?", ref run)) { return; }
+            if (!run) { return; }
 
             // When the conversion factors cannot be set, every output is left empty.
             if (!Utilities.SetConversionFactors()) { return; }

@@ -58,9 +58,9 @@ namespace Kudu.Get
 
         protected override void SolveInstance(IGH_DataAccess DA)
         {
-            bool produce = false;
-            if (!DA.GetData("Run?", ref produce)) { return; }
-            if (!produce) { return; }
+            bool run = false;
+            if (!DA.GetData("Run?", ref run)) { return; }
+            if (!run) { return; }
 
             // When the conversion factors cannot be set, the function returns before any strip is
             // read, which leaves all three outputs empty.

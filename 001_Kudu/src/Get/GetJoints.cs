@@ -240,12 +240,12 @@ namespace Kudu.Get
 
         protected override void SolveInstance(IGH_DataAccess DA)
         {
-            bool boolean = false;
+            bool run = false;
             // Nothing is output unless the toggle has data and is true. This keeps the model from
             // being queried until the user asks.
-            if (!DA.GetData(0, ref boolean))
+            if (!DA.GetData(0, ref run))
                 return;
-            if (!boolean)
+            if (!run)
                 return;
             // A false result stops the solve before any coordinates are read.
             if (!SetConversionFactors())

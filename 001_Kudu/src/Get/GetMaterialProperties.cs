@@ -69,10 +69,10 @@ namespace Kudu.Get
 
         protected override void SolveInstance(IGH_DataAccess DA)
         {
-            bool boolean = false;
-            if (!DA.GetData(0, ref boolean))
+            bool run = false;
+            if (!DA.GetData(0, ref run))
                 return;
-            if (!boolean)
+            if (!run)
                 return;
             if (!SetConversionFactors())
                 return;

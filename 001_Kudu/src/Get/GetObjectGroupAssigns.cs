@@ -56,10 +56,10 @@ namespace Kudu.Get
 
         protected override void SolveInstance(IGH_DataAccess DA)
         {
-            bool boolean = false;
-            if (!DA.GetData(0, ref boolean))
+            bool run = false;
+            if (!DA.GetData(0, ref run))
                 return;
-            if (!boolean)
+            if (!run)
                 return;
             // Stops unless a model is attached, because every call below goes through SapModel.
             if (!IsAttached())
