@@ -262,7 +262,7 @@ namespace Kudu.Get
             var xArray = new double[0]; var yArray = new double[0]; var zArray = new double[0];
             // All coordinates are requested in the "Global" system. The same string goes out as
             // CSys.
-            var igloba = "Global";
+            var csys = "Global";
             var allPoints = new List<Point3d>();
             var allRets = new List<int>();
 
@@ -275,7 +275,7 @@ namespace Kudu.Get
                     {
                         // The ETABS and SAFE objects return every point in one call, as parallel
                         // arrays indexed like pointNum.
-                        ret = SapModel.PointObj.GetAllPoints(ref nameCount, ref pointNum, ref xArray, ref yArray, ref zArray, igloba);
+                        ret = SapModel.PointObj.GetAllPoints(ref nameCount, ref pointNum, ref xArray, ref yArray, ref zArray, csys);
                         CheckRet(ret);
                         // Converts each array in place from model units to document units before
                         // the points are built.
@@ -288,15 +288,14 @@ namespace Kudu.Get
                         // order.
                         for (int i = 0; i < nameCount; i++)
                         {
-                            var pplus = new Point3d(xArray[i], yArray[i], zArray[i]);
-                            allPoints.Add(pplus);
+                            allPoints.Add(new Point3d(xArray[i], yArray[i], zArray[i]));
                         }
 
                         DA.SetData(0, ret);
                         DA.SetData(1, nameCount);
                         DA.SetDataList(2, pointNum.ToList());
                         DA.SetDataList(3, allPoints);
-                        DA.SetData(4, igloba);
+                        DA.SetData(4, csys);
 
                     }
                     else if (SAPObjectName == "CSI.SAP2000.API.SapObject" || SAPObjectName == "CSI.CSiBridge.API.SapObject")
@@ -312,14 +311,13 @@ namespace Kudu.Get
                         {
                             // Each call overwrites x, y and z, so they are converted again on
                             // every pass.
-                            ret = SapModel.PointObj.GetCoordCartesian(pointNum[i], ref x, ref y, ref z, igloba);
+                            ret = SapModel.PointObj.GetCoordCartesian(pointNum[i], ref x, ref y, ref z, csys);
 
                             CheckRet(ret);
                             ConvertFromDefaultUnits(ref x, Unit.AbsoluteDistance);
                             ConvertFromDefaultUnits(ref y, Unit.AbsoluteDistance);
                             ConvertFromDefaultUnits(ref z, Unit.AbsoluteDistance);
-                            var pPlus = new Point3d(x, y, z);
-                            allPoints.Add(pPlus);
+                            allPoints.Add(new Point3d(x, y, z));
                             allRets.Add(ret);
                         }
 
@@ -327,7 +325,7 @@ namespace Kudu.Get
                         DA.SetData(1, nameCount);
                         DA.SetDataList(2, pointNum.ToList());
                         DA.SetDataList(3, allPoints);
-                        DA.SetData(4, igloba);
+                        DA.SetData(4, csys);
 
                     }
                     break;
@@ -336,7 +334,7 @@ namespace Kudu.Get
                     // The name comes from input 1 and is passed on as given. A missing input
                     // leaves it null.
                     DA.GetData<string>(1, ref name);
-                    ret = SapModel.PointObj.GetCoordCartesian(name, ref x, ref y, ref z, igloba);
+                    ret = SapModel.PointObj.GetCoordCartesian(name, ref x, ref y, ref z, csys);
                     CheckRet(ret);
                     ConvertFromDefaultUnits(ref x, Unit.AbsoluteDistance);
                     ConvertFromDefaultUnits(ref y, Unit.AbsoluteDistance);
@@ -348,7 +346,7 @@ namespace Kudu.Get
                     DA.SetData(1, nameCount);
                     DA.SetData(2, name);
                     DA.SetData(3, point);
-                    DA.SetData(4, igloba);
+                    DA.SetData(4, csys);
                     break;
                 case Mode.OnStory:
                     DA.GetData<string>(1, ref storyName);
@@ -362,14 +360,13 @@ namespace Kudu.Get
 
                     for (int i = 0; i < nameCount; i++)
                     {
-                        ret = SapModel.PointObj.GetCoordCartesian(storyPointNames[i], ref x, ref y, ref z, igloba);
+                        ret = SapModel.PointObj.GetCoordCartesian(storyPointNames[i], ref x, ref y, ref z, csys);
 
                         CheckRet(ret);
                         ConvertFromDefaultUnits(ref x, Unit.AbsoluteDistance);
                         ConvertFromDefaultUnits(ref y, Unit.AbsoluteDistance);
                         ConvertFromDefaultUnits(ref z, Unit.AbsoluteDistance);
-                        var pPlus = new Point3d(x, y, z);
-                        allPoints.Add(pPlus);
+                        allPoints.Add(new Point3d(x, y, z));
                         allRets.Add(ret);
                     }
 
@@ -377,7 +374,7 @@ namespace Kudu.Get
                     DA.SetData(1, nameCount);
                     DA.SetDataList(2, pointNum.ToList());
                     DA.SetDataList(3, allPoints);
-                    DA.SetData(4, igloba);
+                    DA.SetData(4, csys);
                     break;
             }
 
