@@ -154,13 +154,13 @@ namespace Kudu.Display
             string anchorAtEndByGroupName = "None";
             string prestressProperties = "Linear";
             double prestress = 1;
-            // Despite its name, this holds the full length of the curve in the model's units. Each
-            // CGS location is a tenth of it, so a 30-unit curve gives 3 at both ends.
-            double cgsAtLastPoint = curve.GetLength();
-            Kudu.Utilities.ConvertToDefaultUnits(ref cgsAtLastPoint, Utility.Unit.AbsoluteDistance);
+            // The full length of the curve in the model's units. Each CGS location is a tenth of
+            // it, so a 30-unit curve gives 3 at both ends.
+            double curveLength = curve.GetLength();
+            Kudu.Utilities.ConvertToDefaultUnits(ref curveLength, Utility.Unit.AbsoluteDistance);
 
-            double cgsFirstPointLocation = cgsAtLastPoint / 10;
-            double cgsLastPointLocation = cgsAtLastPoint / 10;
+            double cgsFirstPointLocation = curveLength / 10;
+            double cgsLastPointLocation = curveLength / 10;
 
             double cgsFirstPointAngle = 0;
             double cgsLastPointAngle = 0;
@@ -223,14 +223,14 @@ namespace Kudu.Display
                 // it empty as continuation rows.
                 if (i == 0)
                 {
-                    PointNumberOfPointsInTendon = numberPointsInTendon.ToString(); ;
+                    PointNumberOfPointsInTendon = numberPointsInTendon.ToString();
                 }
                 else
                 {
                     PointNumberOfPointsInTendon = null;
                 }
 
-                int PointName2 = 0;
+                int PointStation = 0;
                 int PointNumberOfPoints = 0;
                 string PointStationType = null;
                 string PointCoordinateOption = null;
@@ -240,14 +240,14 @@ namespace Kudu.Display
                 // example, i=0 and i=1 both give station 1.
                 if (i % 2 == 0)
                 {
-                    PointName2 = (i + 2) / 2;
+                    PointStation = (i + 2) / 2;
                     PointStationType = "Straight";
                     PointCoordinateOption = "2";
                     PointNumberOfPoints = 1;
                 }
                 else
                 {
-                    PointName2 = (i + 1) / 2;
+                    PointStation = (i + 1) / 2;
                     PointStationType = null;
                     PointCoordinateOption = null;
                     PointNumberOfPoints = 2;
@@ -255,7 +255,7 @@ namespace Kudu.Display
 
                 tableDataAppendix = new string[]
                 {
-                name,   PointNumberOfPointsInTendon,    PointName,      PointName2.ToString(),  PointStationType,   PointCoordinateOption,  null,   PointNumberOfPoints.ToString(),     PointX.ToString(),  PointY.ToString(),
+                name,   PointNumberOfPointsInTendon,    PointName,      PointStation.ToString(),  PointStationType,   PointCoordinateOption,  null,   PointNumberOfPoints.ToString(),     PointX.ToString(),  PointY.ToString(),
                 loadAssignmentType.ToString(),  setModifiersAt.ToString(),  anchorAtStartByGroupName,   anchorAtStartLoadAssignment.ToString(),     anchorAtEndByGroupName,     prestressProperties,    prestress.ToString(),
                 cgsFirstPointLocation.ToString(),   cgsLastPointLocation.ToString(),    null,   null,   cgsFirstPointAngle.ToString(),  null,   null,   cgsLastPointAngle.ToString(),   layer,  notes
                 };
