@@ -506,10 +506,7 @@ namespace Kudu.Display
                             Utilities.SapModel.Results.Setup.SetComboSelectedForOutput(LOADCASECOMBONAME[j]);
                         }
                     }
-                    // `PierForce` returns the pier name before the story name. The outputs below
-                    // put PierName at 2 and StoryName at 3, which differs from the registration
-                    // order in `UpdateParameters`, where StoryName is registered before PierName.
-                    RET = Utilities.SapModel.Results.PierForce(ref NUMR, ref PIERNAME, ref STORYNAME, ref LOADCASE, ref LOC, ref P, ref V2, ref V3, ref T, ref M2, ref M3);
+                    RET = Utilities.SapModel.Results.PierForce(ref NUMR, ref STORYNAME, ref PIERNAME, ref LOADCASE, ref LOC, ref P, ref V2, ref V3, ref T, ref M2, ref M3);
                     Utilities.CheckRet(RET);
                     Utilities.ConvertFromDefaultUnits(ref P, Utilities.Unit.Force);
                     Utilities.ConvertFromDefaultUnits(ref V2, Utilities.Unit.Force);
@@ -519,8 +516,8 @@ namespace Kudu.Display
                     Utilities.ConvertFromDefaultUnits(ref M3, Utilities.Unit.Moment);
                     DA.SetData(0, RET);
                     DA.SetData(1, NUMR);
-                    DA.SetDataList(2, PIERNAME.ToList());
-                    DA.SetDataList(3, STORYNAME.ToList());
+                    DA.SetDataList(2, STORYNAME.ToList());
+                    DA.SetDataList(3, PIERNAME.ToList());
                     DA.SetDataList(4, LOADCASE.ToList());
                     DA.SetDataList(5, LOC.ToList());
                     DA.SetDataList(6, P.ToList());
@@ -543,7 +540,7 @@ namespace Kudu.Display
                             Utilities.SapModel.Results.Setup.SetComboSelectedForOutput(LOADCASECOMBONAME[j]);
                         }
                     }
-                    RET = Utilities.SapModel.Results.SpandrelForce(ref NUMR, ref SPANDRELNAME, ref STORYNAME, ref LOADCASE, ref LOC, ref P, ref V2, ref V3, ref T, ref M2, ref M3);
+                    RET = Utilities.SapModel.Results.SpandrelForce(ref NUMR, ref STORYNAME, ref SPANDRELNAME, ref LOADCASE, ref LOC, ref P, ref V2, ref V3, ref T, ref M2, ref M3);
                     Utilities.CheckRet(RET);
                     Utilities.ConvertFromDefaultUnits(ref P, Utilities.Unit.Force);
                     Utilities.ConvertFromDefaultUnits(ref V2, Utilities.Unit.Force);
@@ -553,10 +550,8 @@ namespace Kudu.Display
                     Utilities.ConvertFromDefaultUnits(ref M3, Utilities.Unit.Moment);
                     DA.SetData(0, RET);
                     DA.SetData(1, NUMR);
-                    // The spandrel name goes to output 2 and the story name to output 3, while
-                    // `UpdateParameters` registers StoryName before SpandrelName for this mode.
-                    DA.SetDataList(2, SPANDRELNAME.ToList());
-                    DA.SetDataList(3, STORYNAME.ToList());
+                    DA.SetDataList(2, STORYNAME.ToList());
+                    DA.SetDataList(3, SPANDRELNAME.ToList());
                     DA.SetDataList(4, LOADCASE.ToList());
                     DA.SetDataList(5, LOC.ToList());
                     DA.SetDataList(6, P.ToList());
