@@ -79,9 +79,6 @@ namespace Kudu.Get
             List<int> retL = new List<int>();
             List<PolylineCurve> CurveL = new List<PolylineCurve>();
 
-            //Name of the design strip.
-            string[] MyNameList = MyName;
-
             // Each design strip yields one entry in retL and one in CurveL, so for a given index j
             // the Ret, Name and Curve outputs refer to the same strip.
             for (int j = 0; j < numberNames; j++)
@@ -120,7 +117,7 @@ namespace Kudu.Get
                 #endregion
 
                 // Get value for the current iteration.
-                int retCurrent = Utilities.SapModel.DesignConcreteSlab.DesignStrip.GetDesignStrip_1(MyNameList[j], ref NumberCurves, ref PointNames, ref x, ref y, ref z, ref T1, ref T2, ref T3, ref S, ref Cont);
+                int retCurrent = Utilities.SapModel.DesignConcreteSlab.DesignStrip.GetDesignStrip_1(MyName[j], ref NumberCurves, ref PointNames, ref x, ref y, ref z, ref T1, ref T2, ref T3, ref S, ref Cont);
 
                 // Check for error.
                 Utilities.CheckRet(retCurrent);
