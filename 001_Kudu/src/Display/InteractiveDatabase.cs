@@ -107,7 +107,7 @@ namespace Kudu.Display
 
             //// analysis results ////
 
-            string[] aTableKeyList = fieldKeyList.ToArray();
+            string[] aFieldKeyList = fieldKeyList.ToArray();
             int NumberRecords = 0;
             // These empty arrays are only placeholders. The call fills them through ref with its
             // own sizes.
@@ -119,7 +119,7 @@ namespace Kudu.Display
             // Call Function //
             // ------------- //
 
-            int ret = Utilities.SapModel.DatabaseTables.GetTableForDisplayArray(tableKey, ref aTableKeyList, groupName,
+            int ret = Utilities.SapModel.DatabaseTables.GetTableForDisplayArray(tableKey, ref aFieldKeyList, groupName,
                 ref NumberRecords, ref FieldKeysIncluded, ref NumberFields, ref TableData);
             // The return code is still passed to the Ret output below, so a failure shows there as
             // well as through CheckRet.
