@@ -27,7 +27,7 @@ Friend Class wDesignConcreteShell
         Get
             ' No version test guards this member, so the wrapper is built on first read under any
             ' host version and reused afterwards.
-            If Not Object.ReferenceEquals(Me.m_Eurocode_2_2004, Nothing) Then
+            If Me.m_Eurocode_2_2004 IsNot Nothing Then
                 Return Me.m_Eurocode_2_2004
             End If
             ' The child wrapper gets this wrapper's version number, so its own checks judge
@@ -43,7 +43,7 @@ Friend Class wDesignConcreteShell
             ' reports the running host version lacks this member, Nothing is returned even when a
             ' wrapper was built on an earlier read.
             If Me.CheckVersionProperty(2.002, 2.002, 2.002, 0, 0) Then Return Nothing
-            If Not Object.ReferenceEquals(Me.m_ACI350_20, Nothing) Then
+            If Me.m_ACI350_20 IsNot Nothing Then
                 Return Me.m_ACI350_20
             End If
             Me.m_ACI350_20 = New wDConcShellACI350_20(Me.SafeProp(Function(t) t.ACI350_20), Me.OAPIVersionNumberGUI)
@@ -56,7 +56,7 @@ Friend Class wDesignConcreteShell
             ' Gated before the cache lookup in the same way as ACI350_20, so a cached
             ' DesignRequest wrapper is never handed out once the check fails.
             If Me.CheckVersionProperty(2.002, 2.002, 2.002, 0, 0) Then Return Nothing
-            If Not Object.ReferenceEquals(Me.m_DesignRequest, Nothing) Then
+            If Me.m_DesignRequest IsNot Nothing Then
                 Return Me.m_DesignRequest
             End If
             Me.m_DesignRequest = New wDConcreteShellDesignRequest(Me.SafeProp(Function(t) t.DesignRequest), Me.OAPIVersionNumberGUI)
@@ -126,7 +126,7 @@ Friend Class wDesignConcreteSlab
     Dim m_ACI318_14 As wDConcSlabACI318_14
     Private ReadOnly Property ACI318_14 As cDConcSlabACI318_14 Implements cDesignConcreteSlab.ACI318_14
         Get
-            If Not Object.ReferenceEquals(Me.m_ACI318_14, Nothing) Then
+            If Me.m_ACI318_14 IsNot Nothing Then
                 Return Me.m_ACI318_14
             End If
             Me.m_ACI318_14 = New wDConcSlabACI318_14(Me.SafeProp(Function(t) t.ACI318_14), Me.OAPIVersionNumberGUI)
@@ -140,7 +140,7 @@ Friend Class wDesignConcreteSlab
     Dim m_DesignStrip As wDesignStrip
     Private ReadOnly Property DesignStrip As cDesignStrip Implements cDesignConcreteSlab.DesignStrip
         Get
-            If Not Object.ReferenceEquals(Me.m_DesignStrip, Nothing) Then
+            If Me.m_DesignStrip IsNot Nothing Then
                 Return Me.m_DesignStrip
             End If
             Me.m_DesignStrip = New wDesignStrip(Me.SafeProp(Function(t) t.DesignStrip), Me.OAPIVersionNumberGUI)
