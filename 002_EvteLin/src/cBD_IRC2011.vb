@@ -1,9 +1,5 @@
 Imports System.Runtime.InteropServices
 
-''' <summary>
-''' The interface is named cBD_IRC2011 while the file is cBD_IRC. Clients bind to the interface
-''' name.
-''' </summary>
 <Guid("23384163-4F3D-436E-8203-FE95F8023E01")> _
 Public Interface cBD_IRC2011
 	<DispId(1)> Function GetPreference(ByVal Item As Integer, ByRef Value As Double) As Integer

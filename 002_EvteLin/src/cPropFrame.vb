@@ -18,7 +18,7 @@ Public Interface cPropFrame
     Function ChangeName(ByVal Name As String, ByVal NewName As String) As Integer
 
     ''' <summary>
-    ''' PropType defaults to whichever eFramePropType member has the value 0. Optional defaults are
+    ''' PropType defaults to 0, which no eFramePropType member has. Optional defaults are
     ''' compiled into each caller, so changing this default affects only callers built afterwards.
     ''' </summary>
     <DispId(2)>
