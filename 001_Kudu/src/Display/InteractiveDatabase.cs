@@ -108,11 +108,11 @@ namespace Kudu.Display
             //// analysis results ////
 
             string[] aFieldKeyList = fieldKeyList.ToArray();
-            int NumberRecords = 0;
+            int TableVersion = 0;
             // These empty arrays are only placeholders. The call fills them through ref with its
             // own sizes.
             string[] FieldKeysIncluded = new string[0];
-            int NumberFields = 0;
+            int NumberRecords = 0;
             string[] TableData = new string[0];
 
             // ------------- //
@@ -120,7 +120,7 @@ namespace Kudu.Display
             // ------------- //
 
             int ret = Utilities.SapModel.DatabaseTables.GetTableForDisplayArray(tableKey, ref aFieldKeyList, groupName,
-                ref NumberRecords, ref FieldKeysIncluded, ref NumberFields, ref TableData);
+                ref TableVersion, ref FieldKeysIncluded, ref NumberRecords, ref TableData);
             // The return code is still passed to the Ret output below, so a failure shows there as
             // well as through CheckRet.
             Utilities.CheckRet(ret);
@@ -130,9 +130,9 @@ namespace Kudu.Display
             // ----------- //
 
             DA.SetData(0, ret);
-            DA.SetData(1, NumberRecords);
+            DA.SetData(1, TableVersion);
             DA.SetDataList(2, FieldKeysIncluded.ToList());
-            DA.SetData(3, NumberFields);
+            DA.SetData(3, NumberRecords);
             DA.SetDataList(4, TableData.ToList());
         }
 
