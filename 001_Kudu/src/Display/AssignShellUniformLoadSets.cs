@@ -75,26 +75,26 @@ namespace Kudu.Display
                 // set new area uniform load set assignments
                 string TableKey = "Area Load Assignments - Uniform Load Sets";
                 string GroupName = null;
-                int NumberGroupsFiltered = 0;
-                string[] FilteredGroups = new string[0];
-                int NumberFields = 0;
+                int TableVersion = 0;
                 string[] FieldsKeysIncluded = new string[0];
+                int NumberRecords = 0;
+                string[] TableData = new string[0];
 
                 ret |= Kudu.Utilities.SapModel.DatabaseTables.GetTableForEditingArray(TableKey, GroupName,
-                    ref NumberGroupsFiltered, ref FilteredGroups, ref NumberFields, ref FieldsKeysIncluded);
+                    ref TableVersion, ref FieldsKeysIncluded, ref NumberRecords, ref TableData);
 
-                FieldsKeysIncluded = FieldsKeysIncluded.Concat(tableDataAppendix.ToArray()).ToArray();
+                TableData = TableData.Concat(tableDataAppendix.ToArray()).ToArray();
 
-                NumberFields += numberRecordsToAppend;
+                NumberRecords += numberRecordsToAppend;
 
-                ret |= Kudu.Utilities.SapModel.DatabaseTables.SetTableForEditingArray(TableKey, ref NumberGroupsFiltered,
-                    ref FilteredGroups, NumberFields, ref FieldsKeysIncluded);
+                ret |= Kudu.Utilities.SapModel.DatabaseTables.SetTableForEditingArray(TableKey, ref TableVersion,
+                    ref FieldsKeysIncluded, NumberRecords, ref TableData);
             }
 
             if (tableDataAppendix != null && tableDataAppendix.Count() != 0)
             {
                 // refresh sap
-                bool ignoreValidationErrors = true;
+                bool fillImportLog = true;
                 int numberFatalErrors = 0;
                 int numberErrors = 0;
                 int numberWarnings = 0;
@@ -102,7 +102,7 @@ namespace Kudu.Display
                 string importLog = null;
 
                 ret |= Kudu.Utilities.SapModel.DatabaseTables.ApplyEditedTables(
-                        ignoreValidationErrors,
+                        fillImportLog,
                         ref numberFatalErrors, ref numberErrors, ref numberWarnings, ref numberInformationMessages,
                         ref importLog);
                 Kudu.Utilities.CheckRet(ret);

@@ -122,42 +122,42 @@ namespace Kudu.Display
                 // set new strip object connectivity
                 string TableKey = "Strip Object Connectivity";
                 string GroupName = null;
-                int NumberGroupsFiltered = 0;
-                string[] FilteredGroups = new string[0];
-                int NumberFields = 0;
+                int TableVersion = 0;
                 string[] FieldsKeysIncluded = new string[0];
+                int NumberRecords = 0;
+                string[] TableData = new string[0];
 
                 Kudu.Utilities.SapModel.DatabaseTables.GetTableForEditingArray(TableKey, GroupName,
-                    ref NumberGroupsFiltered, ref FilteredGroups, ref NumberFields, ref FieldsKeysIncluded);
+                    ref TableVersion, ref FieldsKeysIncluded, ref NumberRecords, ref TableData);
 
-                FieldsKeysIncluded = FieldsKeysIncluded.Concat(tableDataAppendixA.ToArray()).ToArray();
+                TableData = TableData.Concat(tableDataAppendixA.ToArray()).ToArray();
 
                 // The editing call's count parameter is treated as a record count here, so it
                 // grows by the number of buffered rows, not by the number of strings.
-                NumberFields += numberRecordsToAppendA;
+                NumberRecords += numberRecordsToAppendA;
 
-                Kudu.Utilities.SapModel.DatabaseTables.SetTableForEditingArray(TableKey, ref NumberGroupsFiltered,
-                    ref FilteredGroups, NumberFields, ref FieldsKeysIncluded);
+                Kudu.Utilities.SapModel.DatabaseTables.SetTableForEditingArray(TableKey, ref TableVersion,
+                    ref FieldsKeysIncluded, NumberRecords, ref TableData);
             }
 
             if (tableDataAppendixB != null && tableDataAppendixB.Count() != 0)
             {
                 string TableKey = "Concrete Slab Design Overwrites - Strip Based";
                 string GroupName = null;
-                int NumberGroupsFiltered = 0;
-                string[] FilteredGroups = new string[0];
-                int NumberFields = 0;
+                int TableVersion = 0;
                 string[] FieldsKeysIncluded = new string[0];
+                int NumberRecords = 0;
+                string[] TableData = new string[0];
 
                 Kudu.Utilities.SapModel.DatabaseTables.GetTableForEditingArray(TableKey, GroupName,
-                    ref NumberGroupsFiltered, ref FilteredGroups, ref NumberFields, ref FieldsKeysIncluded);
+                    ref TableVersion, ref FieldsKeysIncluded, ref NumberRecords, ref TableData);
 
-                FieldsKeysIncluded = FieldsKeysIncluded.Concat(tableDataAppendixB.ToArray()).ToArray();
+                TableData = TableData.Concat(tableDataAppendixB.ToArray()).ToArray();
 
-                NumberFields += numberRecordsToAppendB;
+                NumberRecords += numberRecordsToAppendB;
 
-                Kudu.Utilities.SapModel.DatabaseTables.SetTableForEditingArray(TableKey, ref NumberGroupsFiltered,
-                    ref FilteredGroups, NumberFields, ref FieldsKeysIncluded);
+                Kudu.Utilities.SapModel.DatabaseTables.SetTableForEditingArray(TableKey, ref TableVersion,
+                    ref FieldsKeysIncluded, NumberRecords, ref TableData);
             }
 
             // Applies the edits only when one of the tables changed. Errors in the import show
@@ -166,7 +166,7 @@ namespace Kudu.Display
                 (tableDataAppendixB != null && tableDataAppendixB.Count() != 0))
             {
                 // refresh sap
-                bool ignoreValidationErrors = true;
+                bool fillImportLog = true;
                 int numberFatalErrors = 0;
                 int numberErrors = 0;
                 int numberWarnings = 0;
@@ -174,7 +174,7 @@ namespace Kudu.Display
                 string importLog = null;
 
                 Kudu.Utilities.SapModel.DatabaseTables.ApplyEditedTables(
-                        ignoreValidationErrors,
+                        fillImportLog,
                         ref numberFatalErrors, ref numberErrors, ref numberWarnings, ref numberInformationMessages,
                         ref importLog);
                 if (numberFatalErrors + numberErrors > 0)

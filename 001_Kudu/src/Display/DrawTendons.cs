@@ -67,7 +67,7 @@ namespace Kudu.Display
 
         /// <summary>
         /// Appends the buffered tendon rows to the current table contents, then applies the edits
-        /// with validation errors ignored.
+        /// with the import log filled.
         /// </summary>
         protected override void AfterSolveInstance()
         {
@@ -83,26 +83,26 @@ namespace Kudu.Display
                 // set new concrete slab tendon
                 string TableKey = "Tendon Object Connectivity";
                 string GroupName = null;
-                int NumberGroupsFiltered = 0;
-                string[] FilteredGroups = new string[0];
-                int NumberFields = 0;
+                int TableVersion = 0;
                 string[] FieldsKeysIncluded = new string[0];
+                int NumberRecords = 0;
+                string[] TableData = new string[0];
 
                 Kudu.Utilities.SapModel.DatabaseTables.GetTableForEditingArray(TableKey, GroupName,
-                    ref NumberGroupsFiltered, ref FilteredGroups, ref NumberFields, ref FieldsKeysIncluded);
+                    ref TableVersion, ref FieldsKeysIncluded, ref NumberRecords, ref TableData);
 
-                FieldsKeysIncluded = FieldsKeysIncluded.Concat(tableDataAppendix.ToArray()).ToArray();
+                TableData = TableData.Concat(tableDataAppendix.ToArray()).ToArray();
 
-                NumberFields += numberRecordsToAppend;
+                NumberRecords += numberRecordsToAppend;
 
-                Kudu.Utilities.SapModel.DatabaseTables.SetTableForEditingArray(TableKey, ref NumberGroupsFiltered,
-                    ref FilteredGroups, NumberFields, ref FieldsKeysIncluded);
+                Kudu.Utilities.SapModel.DatabaseTables.SetTableForEditingArray(TableKey, ref TableVersion,
+                    ref FieldsKeysIncluded, NumberRecords, ref TableData);
             }
 
             if (tableDataAppendix != null && tableDataAppendix.Count() != 0)
             {
                 // refresh sap
-                bool ignoreValidationErrors = true;
+                bool fillImportLog = true;
                 int numberFatalErrors = 0;
                 int numberErrors = 0;
                 int numberWarnings = 0;
@@ -110,7 +110,7 @@ namespace Kudu.Display
                 string importLog = null;
 
                 Kudu.Utilities.SapModel.DatabaseTables.ApplyEditedTables(
-                        ignoreValidationErrors,
+                        fillImportLog,
                         ref numberFatalErrors, ref numberErrors, ref numberWarnings, ref numberInformationMessages,
                         ref importLog);
                 if (numberFatalErrors + numberErrors > 0)
