@@ -230,17 +230,26 @@ public class ComponentTests : IDisposable
         Assert.Contains(table.Records, r => r[0] == "T2" && r[8] == "6" && r[17] == "0.6");
         Assert.Contains(table.Records, r => r[0] == "T3" && r[9] == "1");
         int records = table.Records.Count;
-        Solve("DrawTendons", null, In("Curve", curve), In("Name", "T2"));
+        var lowered = new PolylineCurve(new[] { new Point3d(0, 4500, 3400), new Point3d(6000, 4500, 3200) });
+        Solve("DrawTendons", null, In("Curve", lowered), In("Name", "T2"));
         Assert.Equal(records, running.Model.Tables["Tendon Object Connectivity"].Records.Count);
+        var tendons = Solve("GetTendons");
+        var drawn = (PolylineCurve)Out(tendons, "Curve")[Out(tendons, "Name").IndexOf("T2")];
+        Assert.Single(Out(tendons, "Name"), "T2");
+        Assert.Equal(new[] { new Point3d(0, 4500, 3400), new Point3d(6000, 4500, 3200) }, Enumerable.Range(0, drawn.PointCount).Select(drawn.Point));
     }
 
     [Fact]
     public void DrawDesignStripsAddsTheStripToTheModel()
     {
-        var curve = new PolylineCurve(new[] { new Point3d(0, 1, 3.5), new Point3d(6, 1, 3.5) });
+        var points = new[] { new Point3d(0, 1, 3.5), new Point3d(3, 1, 3.5), new Point3d(6, 1, 3.5) };
+        var curve = new PolylineCurve(points);
         Solve("DrawDesignStrips", null, In("Curve", curve), In("Name", "CSA2"));
         Solve("DrawDesignStrips", null, In("Curve", curve), In("Name", "CSA2"));
-        Assert.Single(running.Model.Tables["Strip Object Connectivity"].Records, r => r[0] == "CSA2");
+        Assert.Equal(2, running.Model.Tables["Strip Object Connectivity"].Records.Count(r => r[0] == "CSA2"));
+        var strips = Solve("GetDesignStrips");
+        var drawn = (PolylineCurve)Out(strips, "Curve")[Out(strips, "Name").IndexOf("CSA2")];
+        Assert.Equal(points, Enumerable.Range(0, drawn.PointCount).Select(drawn.Point));
         Assert.Contains(running.Model.Tables["Concrete Slab Design Overwrites - Strip Based"].Records, r => r[0] == "CSA2");
     }
 

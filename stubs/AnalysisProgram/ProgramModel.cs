@@ -182,6 +182,18 @@ namespace AnalysisProgram
             foreach (var key in ObjectTables.Where(t => t.Value == kind).Select(t => t.Key).Where(m.Tables.ContainsKey))
                 m.Tables[key].Records.RemoveAll(r => names.Contains(r[0]));
         }
+
+        /// <summary>A tendon has a point at the joint each of its records names; a strip runs through the joints its records start and end at, each once.</summary>
+        void AddPoints(string kind, string name)
+        {
+            bool tendon = kind == "Tendons";
+            var t = Table(tendon ? "Tendon Object Connectivity" : "Strip Object Connectivity", out _);
+            var fields = (tendon ? new[] { "Point" } : new[] { "StartPoint", "EndPoint" }).Select(f => t.Fields.IndexOf(f)).ToList();
+            var joints = t.Records.Where(r => r[0] == name).SelectMany(r => fields.Select(f => Find("Joints", r[f]))).Where(j => j != null);
+            foreach (var j in tendon ? joints.ToList() : joints.Distinct().ToList())
+                Rows(tendon ? "TendonPoints" : "StripPoints").Add(tendon ? new Row { ["Tendon"] = name, ["Point"] = j["Name"], ["X"] = j["X"], ["Y"] = j["Y"], ["Z"] = j["Z"] }
+                    : new Row { ["Strip"] = name, ["Point"] = j["Name"] });
+        }
         #endregion
 
         #region cSapModel
@@ -783,13 +795,14 @@ namespace AnalysisProgram
         int cDatabaseTables.ApplyEditedTables(bool FillImportLog, ref int NumFatalErrors, ref int NumErrorMsgs, ref int NumWarnMsgs, ref int NumInfoMsgs, ref string ImportLog)
         {
             foreach (var edit in editedTables)
-            {
                 m.Tables[edit.Key].Records = edit.Value;
-                // A record of an object not in the model adds the object.
-                if (ObjectTables.TryGetValue(edit.Key, out var kind))
-                    foreach (var name in edit.Value.Select(r => r[0]).Distinct().Where(n => Find(kind, n) == null))
-                        Rows(kind).Add(new Row { ["Name"] = name });
-            }
+            // A record of an object not in the model adds the object, with the points its records name.
+            foreach (var edit in editedTables.Where(e => ObjectTables.ContainsKey(e.Key)))
+                foreach (var name in edit.Value.Select(r => r[0]).Distinct().Where(n => Find(ObjectTables[edit.Key], n) == null))
+                {
+                    Rows(ObjectTables[edit.Key]).Add(new Row { ["Name"] = name });
+                    AddPoints(ObjectTables[edit.Key], name);
+                }
             ImportLog = FillImportLog ? string.Join(Environment.NewLine, editedTables.Select(e => e.Key + ": " + e.Value.Count + " records")) : "";
             NumFatalErrors = NumErrorMsgs = NumWarnMsgs = NumInfoMsgs = 0;
             editedTables.Clear();
