@@ -797,12 +797,13 @@ namespace AnalysisProgram
             foreach (var edit in editedTables)
                 m.Tables[edit.Key].Records = edit.Value;
             // A record of an object not in the model adds the object, with the points its records name.
-            foreach (var edit in editedTables.Where(e => ObjectTables.ContainsKey(e.Key)))
-                foreach (var name in edit.Value.Select(r => r[0]).Distinct().Where(n => Find(ObjectTables[edit.Key], n) == null))
-                {
-                    Rows(ObjectTables[edit.Key]).Add(new Row { ["Name"] = name });
-                    AddPoints(ObjectTables[edit.Key], name);
-                }
+            foreach (var edit in editedTables)
+                if (ObjectTables.TryGetValue(edit.Key, out var kind))
+                    foreach (var name in edit.Value.Select(r => r[0]).Distinct().Where(n => Find(kind, n) == null))
+                    {
+                        Rows(kind).Add(new Row { ["Name"] = name });
+                        AddPoints(kind, name);
+                    }
             ImportLog = FillImportLog ? string.Join(Environment.NewLine, editedTables.Select(e => e.Key + ": " + e.Value.Count + " records")) : "";
             NumFatalErrors = NumErrorMsgs = NumWarnMsgs = NumInfoMsgs = 0;
             editedTables.Clear();
